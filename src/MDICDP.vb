@@ -43,7 +43,7 @@ Public Class MDICDP
             DocFolder(dfIndex) = New frmDoc
             DocFolder(dfIndex).Show()
         Else
-            DocFolder(dfIndex).Close()
+            DocFolder(0).Close()
         End If
     End Sub
 
@@ -53,7 +53,7 @@ Public Class MDICDP
             DocFolder(dfIndex) = New frmDoc
             DocFolder(dfIndex).Show()
         Else
-            DocFolder(dfIndex).Close()
+            DocFolder(1).Close()
         End If
     End Sub
 
@@ -63,7 +63,7 @@ Public Class MDICDP
             TreeFolder(tfIndex) = New frmTree
             TreeFolder(tfIndex).Show()
         Else
-            TreeFolder(tfIndex).Close()
+            TreeFolder(0).Close()
         End If
     End Sub
 
@@ -73,7 +73,7 @@ Public Class MDICDP
             TreeFolder(tfIndex) = New frmTree
             TreeFolder(tfIndex).Show()
         Else
-            TreeFolder(tfIndex).Close()
+            TreeFolder(1).Close()
         End If
     End Sub
 

@@ -558,4 +558,41 @@ Module TreeData
         End With
     End Sub
 
+    '要求列示文件
+    Public Sub RetrievalDoc2(ByVal DocId As Integer, ByVal BeginFile As Integer, ByVal BeginPos As Integer, ByVal EndFile As Integer, ByVal EndPos As Integer)
+        Dim df As Integer
+        Dim dt As Integer
+
+        ' Finds the folder and tab showing DocId, puts the document there if needed, then selects
+        ' the range.
+        Call GetDocFolderAndTab(DocId, df, dt)
+
+        If df = -1 Then
+            Call GetFreeDocFolderAndTab(df, dt)
+            If df = -1 Then
+                MsgBox("文件夾已滿，請先清除!", 0, "文件夾已滿")
+                Exit Sub
+            End If
+            '放置到指定的Tab中
+            frmCatalog.cdfIndex = df
+            frmCatalog.cdtIndex = dt
+            Doc.ID = DocId
+            Doc.Caption = GetDocName(DocId)
+            DocFdOpt = df * 4 + dt
+
+            Call frmCatalog.cmdDocPut_Click(frmCatalog.cmdDocPut, Nothing)
+        End If
+
+        DocFolder(df).tabDoc.SelectedIndex = dt
+        ' The range starts in BeginFile, which is loaded when the tab shows another file.
+        If dState(df, dt).FileID <> BeginFile Then
+            dState(df, dt).FileID = BeginFile
+            dState(df, dt).FileName = GetTextFileName(DocId, BeginFile)
+            LoadFile(df, dt)
+        End If
+        HighlightATX(atxDoc(df, dt), BeginPos, EndPos)
+        atxDoc(df, dt).Focus()
+        DocFolder(df).BringToFront()
+    End Sub
+
 End Module

@@ -270,6 +270,28 @@ Module Window
         TabCaption = ret
     End Function
 
+    '當選取一個知識結構視窗
+    Public Sub TreeFolder_Activate()
+        Dim i As Integer, j As Integer
+
+        ' The three option sets of the catalog show the same eight slots.
+        For i = 0 To 1
+            For j = 0 To 3
+                optFdTree(i * 4 + j).Text = TabCaption(j) & tState(i, j).Caption
+                optFdTree_Dic(i * 4 + j).Text = optFdTree(i * 4 + j).Text
+                optFdTree_Context(i * 4 + j).Text = optFdTree(i * 4 + j).Text
+            Next
+        Next
+
+        ' As for documents, j is the folder and i the tab of the slot that TreeFdOpt names.
+        If TreeFdOpt <= 3 Then j = 0 : i = TreeFdOpt
+        If TreeFdOpt >= 4 Then j = 1 : i = TreeFdOpt - 4
+        frmCatalog.cmdTreeExtract.Enabled = tState(j, i).Visible
+        frmCatalog.cmdDicExtract.Enabled = tState(j, i).Visible
+        frmCatalog.cmdContextExtract.Enabled = tState(j, i).Visible
+
+    End Sub
+
     '當選取一個文件結構視窗
     Public Sub DocFolder_Activate()
         Dim i As Integer, j As Integer

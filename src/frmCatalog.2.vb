@@ -6,7 +6,7 @@ Partial Public Class frmCatalog
 	''' contents are reused next time. Other close reasons, such as the MDI parent or the
 	''' application shutting down, let the form really close. The menu item is reset in both cases.
 	''' </summary>
-	Private Sub frmCatalog_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+	Private Sub frmCatalog_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
 		MDICDP.FileCatalogMenuItem.Tag = "關閉"
 		MDICDP.FileCatalogMenuItem.Text = "開啟目錄夾"
@@ -17,7 +17,7 @@ Partial Public Class frmCatalog
 		End If
 	End Sub
 
-	Private Sub frmCatalog_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub frmCatalog_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 		' Set before Top and Left, so those offsets are measured inside the MDI parent's client
 		' area.
 		MdiParent = MDICDP

@@ -59,19 +59,19 @@ Partial Public Class frmCatalog
         End If
     End Sub
 
-    Private Sub tabTree_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tabTree_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tabTree.Click
         Me.Activate()
     End Sub
 
-    Private Sub tabSubTree_TreeFolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tabSubTree_TreeFolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tabSubTree_TreeFolder.Click
         Me.Activate()
     End Sub
 
-    Private Sub tabSubDoc_DocFolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tabSubDoc_DocFolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tabSubDoc_DocFolder.Click
         Me.Activate()
     End Sub
 
-    Private Sub tabDoc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tabDoc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tabDoc.Click
         Me.Activate()
     End Sub
 
@@ -500,11 +500,35 @@ Partial Public Class frmCatalog
         cmdFileDownward.Enabled = lstTextFile.SelectedIndex < (lstTextFile.Items.Count - 1)
     End Sub
 
+    Private Sub cmdFileUpward_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdFileUpward.Click, cmdFileDownward.Click
+        Dim r As Integer = lstTextFile.SelectedIndex
+        Dim s As Integer
+        Dim item As Object = lstTextFile.SelectedItem
+        Dim seqR As Integer
+        Dim seqS As Integer
+        ' 上移 trades places with the file above and 下移 with the one below, in 序號 and in the list.
+        If sender Is cmdFileUpward Then s = r - 1 Else s = r + 1
+        tbDocFile.Seek("=", Doc.ID, item.itemid)
+        seqR = tbDocFile.Fields("序號").Value
+        tbDocFile.Seek("=", Doc.ID, lstTextFile.Items(s).itemid)
+        seqS = tbDocFile.Fields("序號").Value
+        tbDocFile.Edit()
+        tbDocFile.Fields("序號").Value = seqR
+        tbDocFile.Update()
+        tbDocFile.Seek("=", Doc.ID, item.itemid)
+        tbDocFile.Edit()
+        tbDocFile.Fields("序號").Value = seqS
+        tbDocFile.Update()
+        lstTextFile.Items.RemoveAt(r)
+        lstTextFile.Items.Insert(s, item)
+        lstTextFile.SelectedIndex = s
+    End Sub
+
     Private Sub lstTreeLinkDoc_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstTreeLinkDoc.SelectedIndexChanged
         cmdDeleteDocLink.Enabled = lstTreeLinkDoc.SelectedIndex >= 0
     End Sub
 
-    Private Sub cmdDeleteDocLink_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDeleteDocLink.Click, cmdDeleteDocLink_Dic.Click
+    Private Sub cmdDeleteDocLink_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDeleteDocLink.Click, cmdDeleteDocLink_Dic.Click, cmdDeleteDocLink_Context.Click
         Dim keep As Integer
         Dim n, k As Integer
         Dim docname As String
@@ -515,8 +539,8 @@ Partial Public Class frmCatalog
         Dim title As String
         Dim response As Integer
 
-        ' One handler serves the structure and dictionary link lists, and id is the structure or
-        ' dictionary on the other end of the link.
+        ' One handler serves the structure, dictionary and context link lists, and id is the
+        ' structure on the other end of the link.
         Select Case sender.Name
             Case "cmdDeleteDocLink"
                 lst = lstTreeLinkDoc
@@ -524,6 +548,9 @@ Partial Public Class frmCatalog
             Case "cmdDeleteDocLink_Dic"
                 lst = lstDicLinkDoc
                 id = Dictionary.ID
+            Case "cmdDeleteDocLink_Context"
+                lst = lstContextLinkDoc
+                id = Context.ID
         End Select
         docname = lst.SelectedItem.itemtext
         ' Here keep holds the linked document's id, not a list index.

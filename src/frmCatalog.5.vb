@@ -6,7 +6,7 @@ Partial Public Class frmCatalog
         cmdDeleteTreeLink.Enabled = (lstDocLinkTree.SelectedIndex >= 0)
     End Sub
 
-    Private Sub cmdDicExtract_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDicExtract.Click
+    Private Sub cmdDicExtract_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDicExtract.Click, cmdTreeExtract.Click, cmdContextExtract.Click
         Dim mesg As String
         Dim i As Integer
         Dim treeIndex As Integer
@@ -155,6 +155,10 @@ Partial Public Class frmCatalog
 #End Region
 
 #Region "情境"
+
+    Private Sub lstContextLinkDoc_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstContextLinkDoc.SelectedIndexChanged
+        cmdDeleteDocLink_Context.Enabled = (lstContextLinkDoc.SelectedIndex >= 0)
+    End Sub
 
     Private Sub txtAddContextName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtAddContextName.TextChanged
         ' The template box is visible only in name mode. There a new context also needs a
@@ -359,9 +363,6 @@ Partial Public Class frmCatalog
     Private Sub txtRenameContextName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtRenameContextName.TextChanged
         ' Renaming a context or template needs both a current name and a new one.
         cmdRenameContext.Enabled = (txtRenameContextName.Text.Length > 0 And txtContextName_SubContextRename.Text.Length > 0)
-    End Sub
-
-    Private Sub cmdContextExtract_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdContextExtract.Click
     End Sub
 
 #End Region

@@ -141,6 +141,15 @@ Public Class frmRetrieval
     Private Sub TreeView1_NodeMouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeNodeMouseClickEventArgs) Handles TreeView1.NodeMouseDoubleClick, TreeView2.NodeMouseDoubleClick, TreeView3.NodeMouseDoubleClick, TreeView4.NodeMouseDoubleClick
         RetrievalDoc()
     End Sub
+    ''' <summary>
+    ''' A double-click on a document node opens it as 查閱 does; other nodes just expand.
+    ''' </summary>
+    Private Sub RetrievalDoc()
+        Dim ndSelected As TreeNode = tlstTreeR(rtIndex).SelectedNode
+        If ndSelected IsNot Nothing AndAlso CStr(ndSelected.Tag).StartsWith("0/") Then
+            LookupDoc_Click(LookupDoc, EventArgs.Empty)
+        End If
+    End Sub
     Private Sub LookupDoc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LookupDoc.Click
         Dim tlstTree As TreeView
         Dim strTag As String
