@@ -21,6 +21,7 @@ Public Class MDICDP
 
     Private Sub ShowRetrieval(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FileRetrievalMenuItem.Click
         If FileRetrievalMenuItem.Tag = "關閉" Then
+            frmRetrieval.MdiParent = Me
             frmRetrieval.Show()
 
             FileRetrievalMenuItem.Tag = "開啟"
@@ -41,6 +42,9 @@ Public Class MDICDP
             ' new folder starts.
             dfIndex = 0
             DocFolder(dfIndex) = New frmDoc
+            ' A folder is made an MDI child before it is shown: under Mono, one that becomes a child
+            ' only in its Load is given a new window, and the old one is painted after it has closed.
+            DocFolder(dfIndex).MdiParent = Me
             DocFolder(dfIndex).Show()
         Else
             DocFolder(0).Close()
@@ -51,6 +55,7 @@ Public Class MDICDP
         If dfState(1).Opened = 0 Then
             dfIndex = 1
             DocFolder(dfIndex) = New frmDoc
+            DocFolder(dfIndex).MdiParent = Me
             DocFolder(dfIndex).Show()
         Else
             DocFolder(1).Close()
@@ -61,6 +66,7 @@ Public Class MDICDP
         If tfState(0).Opened = 0 Then
             tfIndex = 0
             TreeFolder(tfIndex) = New frmTree
+            TreeFolder(tfIndex).MdiParent = Me
             TreeFolder(tfIndex).Show()
         Else
             TreeFolder(0).Close()
@@ -71,6 +77,7 @@ Public Class MDICDP
         If tfState(1).Opened = 0 Then
             tfIndex = 1
             TreeFolder(tfIndex) = New frmTree
+            TreeFolder(tfIndex).MdiParent = Me
             TreeFolder(tfIndex).Show()
         Else
             TreeFolder(1).Close()

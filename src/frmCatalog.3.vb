@@ -184,6 +184,7 @@ Partial Public Class frmCatalog
         If Not tState(tfIndex, ttIndex).Visible Then
             If Not tfState(tfIndex).Opened Then
                 TreeFolder(tfIndex) = New frmTree
+                TreeFolder(tfIndex).MdiParent = MDICDP
                 TreeFolder(tfIndex).Show()
             End If
             tState(tfIndex, ttIndex).Visible = True
@@ -395,6 +396,7 @@ Partial Public Class frmCatalog
         If Not dState(dfIndex, dtIndex).Visible Then
             If Not dfState(dfIndex).Opened Then
                 DocFolder(dfIndex) = New frmDoc
+                DocFolder(dfIndex).MdiParent = MDICDP
                 DocFolder(dfIndex).Show()
             End If
             dState(dfIndex, dtIndex).Visible = True

@@ -9,22 +9,22 @@ Public Class CatalogTests
                                 ByVal deletePage As TabPage, ByVal delete As Button)
         Open(list.Parent) : Open(addPage)
         addBox.Text = "新結構"
-        add.PerformClick()
+        Click(add)
         Assert.Equal("新結構", list.SelectedItem.ToString())
         Dim id = Column("SELECT ID AS v FROM 知識結構 WHERE 名稱 = '新結構' AND 類型 = " & kind).Single()
         Assert.Equal({"新結構"}, Column("SELECT 名稱 AS v FROM 樹狀結構 WHERE 節點ID = 1 AND Father = -1 AND 樹狀結構ID = " & id))
-        add.PerformClick()
+        Click(add)
         Assert.Contains("新結構", Boxes.Last())
         Assert.Single(Column("SELECT ID AS v FROM 知識結構 WHERE 名稱 = '新結構'"))
 
         Open(renamePage)
         renameBox.Text = "改名結構"
-        rename.PerformClick()
+        Click(rename)
         Assert.Equal("改名結構", list.SelectedItem.ToString())
         Assert.Equal({"改名結構"}, Column("SELECT 名稱 AS v FROM 知識結構 WHERE ID = " & id))
 
         Open(deletePage)
-        delete.PerformClick()
+        Click(delete)
         Assert.DoesNotContain("改名結構", Texts(list))
         Assert.Empty(Column("SELECT ID AS v FROM 知識結構 WHERE ID = " & id))
         Assert.Empty(Column("SELECT 節點ID AS v FROM 樹狀結構 WHERE 樹狀結構ID = " & id))
@@ -53,13 +53,13 @@ Public Class CatalogTests
                              Open(.tabContextName) : Open(.tabSubContext_Add)
                              Assert.Equal("人物範本", .txtContextName_SubContextTemplateAdd.Text)
                              .txtAddContextName.Text = "顓頊情境"
-                             .cmdAddContext.PerformClick()
+                             Click(.cmdAddContext)
                              Assert.Equal({"3"}, Column("SELECT 範本 AS v FROM 知識結構 WHERE 名稱 = '顓頊情境'"))
 
                              Open(.tabContextTemplate) : Open(.tabSubContext_Link)
                              Assert.Equal({"黃帝情境", "顓頊情境"}, Texts(.lstContextLink))
                              Open(.tabSubContext_Delete)
-                             .cmdDeleteContext.PerformClick()
+                             Click(.cmdDeleteContext)
                              Assert.Contains("已被參考", Boxes.Single())
                              Assert.Equal({"人物範本"}, Texts(.lstContextTemplate))
                              Assert.Single(Column("SELECT ID AS v FROM 知識結構 WHERE ID = 3"))
@@ -73,21 +73,21 @@ Public Class CatalogTests
                          With frmCatalog
                              Open(.tabSubDoc_Add)
                              .txtAddDocName.Text = "夏本紀"
-                             .cmdAddDoc.PerformClick()
+                             Click(.cmdAddDoc)
                              Assert.Equal("夏本紀", .lstDoc.SelectedItem.ToString())
-                             .cmdAddDoc.PerformClick()
+                             Click(.cmdAddDoc)
                              Assert.Contains("夏本紀", Boxes.Last())
                              Assert.Single(Column("SELECT ID AS v FROM 文件 WHERE 名稱 = '夏本紀'"))
 
                              Open(.tabSubDoc_Raname)
                              .txtRenameDocName.Text = "殷本紀"
-                             .cmdRenameDoc.PerformClick()
+                             Click(.cmdRenameDoc)
                              Assert.Equal({"五帝本紀", "殷本紀"}, Texts(.lstDoc))
                              Assert.Single(Column("SELECT ID AS v FROM 文件 WHERE 名稱 = '殷本紀'"))
 
                              .lstDoc.SelectedIndex = 0
                              Open(.tabSubDoc_Delete)
-                             .cmdDeleteDoc.PerformClick()
+                             Click(.cmdDeleteDoc)
                              Assert.Equal({"殷本紀"}, Texts(.lstDoc))
                              Assert.Empty(Column("SELECT ID AS v FROM 文件 WHERE ID = 1"))
                              Assert.Empty(Column("SELECT 檔名ID AS v FROM 文件檔名 WHERE 文件ID = 1"))
@@ -103,27 +103,27 @@ Public Class CatalogTests
                              Open(.tabSubDoc_File)
                              Assert.Equal({"wudi1.txt", "wudi2.txt"}, Texts(.lstTextFile))
                              .txtFileName_SubDocFile.Text = "wudi3.txt"
-                             .cmdFilePut.PerformClick()
-                             .cmdFilePut.PerformClick()
+                             Click(.cmdFilePut)
+                             Click(.cmdFilePut)
                              Assert.Contains("wudi3.txt", Boxes.Single())
                              Assert.Equal({"wudi1.txt", "wudi2.txt", "wudi3.txt"}, Texts(.lstTextFile))
                              Assert.Equal({"3"}, Column("SELECT 序號 AS v FROM 文件檔名 WHERE 文件ID = 1 AND 檔名ID = 3 AND 名稱 = 'wudi3.txt'"))
 
                              .lstTextFile.SelectedIndex = 2
                              .txtFileName_SubDocFile.Text = "wudi4.txt"
-                             .cmdFileRename.PerformClick()
-                             .cmdFileUpward.PerformClick()
+                             Click(.cmdFileRename)
+                             Click(.cmdFileUpward)
                              Assert.Equal({"wudi1.txt", "wudi4.txt", "wudi2.txt"}, Texts(.lstTextFile))
                              Assert.Equal(1, .lstTextFile.SelectedIndex)
                              Assert.Equal({"wudi1.txt", "wudi4.txt", "wudi2.txt"}, Column("SELECT 名稱 AS v FROM 文件檔名 WHERE 文件ID = 1 ORDER BY 序號"))
-                             .cmdFileUpward.PerformClick()
-                             .cmdFileDownward.PerformClick()
-                             .cmdFileDownward.PerformClick()
+                             Click(.cmdFileUpward)
+                             Click(.cmdFileDownward)
+                             Click(.cmdFileDownward)
                              Assert.Equal({"wudi1.txt", "wudi2.txt", "wudi4.txt"}, Column("SELECT 名稱 AS v FROM 文件檔名 WHERE 文件ID = 1 ORDER BY 序號"))
                              Assert.Equal(2, .lstTextFile.SelectedIndex)
 
                              .lstTextFile.SelectedIndex = 1
-                             .cmdFileExtract.PerformClick()
+                             Click(.cmdFileExtract)
                              Assert.Equal({"wudi1.txt", "wudi4.txt"}, Texts(.lstTextFile))
                              Assert.Empty(Column("SELECT 檔名ID AS v FROM 文件檔名 WHERE 檔名ID = 2"))
                              Assert.Empty(Column("SELECT NodeID AS v FROM 文件標誌 WHERE 起始檔案 = 2"))
@@ -139,19 +139,19 @@ Public Class CatalogTests
                              Open(.tabSubDoc_Link)
                              Assert.Equal({"史記", "詞典", "黃帝情境"}.OrderBy(Function(n) n, StringComparer.Ordinal), Texts(.lstDocLinkTree))
                              .lstDocLinkTree.SelectedItem = .lstDocLinkTree.Items.Cast(Of Object)().First(Function(i) i.ToString() = "詞典")
-                             .cmdDeleteTreeLink.PerformClick()
+                             Click(.cmdDeleteTreeLink)
                              Assert.Empty(Column("SELECT NodeID AS v FROM 文件標誌 WHERE 樹狀結構ID = 2"))
 
                              Open(.tabSubTree_Link)
                              Assert.Equal({"五帝本紀"}, Texts(.lstTreeLinkDoc))
-                             .cmdDeleteDocLink.PerformClick()
+                             Click(.cmdDeleteDocLink)
                              Assert.Empty(Texts(.lstTreeLinkDoc))
                              Assert.Empty(Column("SELECT NodeID AS v FROM 文件標誌 WHERE 樹狀結構ID = 1"))
 
                              Open(.tabContextName) : Open(.tabSubContext_Link)
                              Assert.Equal("人物範本", .txtContextName_SubContextTemplateLink.Text)
                              Assert.Equal({"五帝本紀"}, Texts(.lstContextLinkDoc))
-                             .cmdDeleteDocLink_Context.PerformClick()
+                             Click(.cmdDeleteDocLink_Context)
                              Assert.Empty(Column("SELECT NodeID AS v FROM 文件標誌"))
                              Assert.Equal(3, Boxes.Count)
                          End With

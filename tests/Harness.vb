@@ -117,6 +117,14 @@ Module Harness
     End Sub
 
     ''' <summary>
+    ''' A click on a button or a menu item, with the messages it leaves handled as the program's loop would.
+    ''' </summary>
+    Sub Click(ByVal item As Object)
+        item.PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>
     ''' Brings a tab page to the front, with the pages that hold it.
     ''' </summary>
     Sub Open(ByVal page As TabPage)
@@ -126,6 +134,7 @@ Module Harness
         End While
         If c IsNot Nothing Then Open(DirectCast(c, TabPage))
         DirectCast(page.Parent, TabControl).SelectedTab = page
+        Application.DoEvents()
     End Sub
 
     ''' <summary>

@@ -1,0 +1,75 @@
+Public Class FolderTests
+    ''' <summary>
+    ''' Puts the selected structure of a catalog tab into a slot of a structure folder.
+    ''' </summary>
+    Private Sub PutTree(ByVal folderPage As TabPage, ByVal slot As RadioButton, ByVal put As Button)
+        Open(folderPage)
+        slot.Checked = True
+        Click(put)
+    End Sub
+
+    ''' <summary>
+    ''' Takes out what a slot of a structure folder holds, the slot picked anew on the catalog tab.
+    ''' </summary>
+    Private Sub Extract(ByVal folderPage As TabPage, ByVal slot As RadioButton, ByVal extract As Button)
+        Open(folderPage)
+        slot.Checked = False
+        slot.Checked = True
+        Assert.True(extract.Enabled)
+        Click(extract)
+    End Sub
+
+    <Fact>
+    Public Sub EachKindOfStructureGoesIntoAFolderOpensLevelByLevelAndComesOut()
+        RunOnLibrary(Sub()
+                         With frmCatalog
+                             PutTree(.tabSubTree_TreeFolder, .optFdTree1_2, .cmdTreePut)
+                             PutTree(.tabSubDic_TreeFolder, .optFdTree2_1_Dic, .cmdDicPut)
+                             Open(.tabContextName)
+                             PutTree(.tabSubContext_TreeFolder, .optFdTree1_3_Context, .cmdContextPut)
+                             Open(.tabContextTemplate)
+                             PutTree(.tabSubContext_TreeFolder, .optFdTree1_4_Context, .cmdContextPut)
+
+                             Assert.Equal({"1", "2.史記", "3.黃帝情境", "4.人物範本"}, TreeFolder(0).tabTree.TabPages.Cast(Of TabPage).Select(Function(p) p.Text))
+                             Assert.Equal("1.詞典", TreeFolder(1).tabTree1.Text)
+                             Assert.Equal("2.史記", .optFdTree1_2_Dic.Text)
+                             Assert.Equal("關閉知識結構夾二", MDICDP.FileKnowledgeMenuItem2.Text)
+
+                             Dim root = tlstTree(0, 1).Nodes.Cast(Of TreeNode).Single()
+                             Assert.Equal({"本紀", "列傳"}, Texts(root.Nodes))
+                             Dim annals = root.Nodes(0)
+                             Assert.Equal({"Loading..."}, Texts(annals.Nodes))
+                             annals.Expand()
+                             Assert.Equal({"五帝本紀"}, Texts(annals.Nodes))
+                             Assert.Empty(root.Nodes(1).Nodes)
+                             Assert.Equal({"軒轅"}, Texts(tlstTree(1, 0).Nodes(0).Nodes))
+
+                             Extract(.tabSubTree_TreeFolder, .optFdTree1_2, .cmdTreeExtract)
+                             Open(.tabContextName)
+                             Extract(.tabSubContext_TreeFolder, .optFdTree1_3_Context, .cmdContextExtract)
+                             Open(.tabContextTemplate)
+                             Extract(.tabSubContext_TreeFolder, .optFdTree1_4_Context, .cmdContextExtract)
+                             Assert.Equal("2.", TreeFolder(0).tabTree2.Text)
+                             Assert.Empty(tlstTree(0, 1).Nodes)
+                             Assert.Equal("開啟知識結構夾一", MDICDP.FileKnowledgeMenuItem1.Text)
+                             Assert.Equal(0, tfState(0).Opened)
+                             Assert.True(TreeFolder(0).IsDisposed)
+                             Assert.Equal(3, Boxes.Count)
+                             Extract(.tabSubDic_TreeFolder, .optFdTree2_1_Dic, .cmdDicExtract)
+                             Assert.Equal(4, Boxes.Count)
+                             Assert.True(TreeFolder(1).IsDisposed)
+
+                             Click(MDICDP.FileKnowledgeMenuItem2)
+                             Assert.Equal("關閉知識結構夾二", MDICDP.FileKnowledgeMenuItem2.Text)
+                             PutTree(.tabSubDic_TreeFolder, .optFdTree2_2_Dic, .cmdDicPut)
+                             Click(MDICDP.FileKnowledgeMenuItem2)
+                             Assert.Contains("關閉知識結構夾二", Boxes.Last())
+                             Assert.True(TreeFolder(1).IsDisposed)
+                             Assert.True(NoTreeVisible())
+                             Click(MDICDP.FileKnowledgeMenuItem1)
+                             Assert.Equal("知識結構夾一", TreeFolder(0).Text)
+                             Assert.NotEqual(0, tfState(0).Opened)
+                         End With
+                     End Sub)
+    End Sub
+End Class
