@@ -235,8 +235,8 @@ Module TreeData
         'Fix Finished
         rs.Close()
 
-        '儲存文件
-        atx.SaveFile(ValnevikDocuments & "\" & fn, RichTextBoxStreamType.PlainText)
+        '儲存文件 as UTF-8, as the text files are; RichTextBox.SaveFile writes plain text as ASCII under Mono.
+        System.IO.File.WriteAllText(ValnevikDocuments & "\" & fn, atx.Text)
         atx.Cursor = Cursors.Default
     End Sub
 

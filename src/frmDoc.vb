@@ -254,11 +254,12 @@ Public Class frmDoc
         Dim tx As RichTextBox
 
         tx = ContextMenuDoc.SourceControl
-        If iData.GetDataPresent(DataFormats.Text) Then
+        If iData.GetDataPresent(DataFormats.UnicodeText) Then
             ' Moving the caret to the end of the selection makes the paste go after the selected
-            ' text instead of replacing it. Only plain text is pasted.
+            ' text instead of replacing it. Only plain text is pasted, as Unicode, which keeps the
+            ' Chinese characters that the ANSI Text format turns into ? under Mono.
             tx.SelectionStart = tx.SelectionStart + tx.SelectionLength
-            tx.SelectedText = CType(iData.GetData(DataFormats.Text), String)
+            tx.SelectedText = CType(iData.GetData(DataFormats.UnicodeText), String)
         End If
     End Sub
  

@@ -72,23 +72,23 @@ Public Class CatalogTests
         RunOnLibrary(Sub()
                          With frmCatalog
                              Open(.tabSubDoc_Add)
-                             .txtAddDocName.Text = "夏本紀"
+                             .txtAddDocName.Text = "殷本紀"
                              Click(.cmdAddDoc)
-                             Assert.Equal("夏本紀", .lstDoc.SelectedItem.ToString())
+                             Assert.Equal("殷本紀", .lstDoc.SelectedItem.ToString())
                              Click(.cmdAddDoc)
-                             Assert.Contains("夏本紀", Boxes.Last())
-                             Assert.Single(Column("SELECT ID AS v FROM 文件 WHERE 名稱 = '夏本紀'"))
+                             Assert.Contains("殷本紀", Boxes.Last())
+                             Assert.Single(Column("SELECT ID AS v FROM 文件 WHERE 名稱 = '殷本紀'"))
 
                              Open(.tabSubDoc_Raname)
-                             .txtRenameDocName.Text = "殷本紀"
+                             .txtRenameDocName.Text = "周本紀"
                              Click(.cmdRenameDoc)
-                             Assert.Equal({"五帝本紀", "殷本紀"}, Texts(.lstDoc))
-                             Assert.Single(Column("SELECT ID AS v FROM 文件 WHERE 名稱 = '殷本紀'"))
+                             Assert.Equal({"五帝本紀", "夏本紀", "周本紀"}, Texts(.lstDoc))
+                             Assert.Single(Column("SELECT ID AS v FROM 文件 WHERE 名稱 = '周本紀'"))
 
                              .lstDoc.SelectedIndex = 0
                              Open(.tabSubDoc_Delete)
                              Click(.cmdDeleteDoc)
-                             Assert.Equal({"殷本紀"}, Texts(.lstDoc))
+                             Assert.Equal({"夏本紀", "周本紀"}, Texts(.lstDoc))
                              Assert.Empty(Column("SELECT ID AS v FROM 文件 WHERE ID = 1"))
                              Assert.Empty(Column("SELECT 檔名ID AS v FROM 文件檔名 WHERE 文件ID = 1"))
                              Assert.Empty(Column("SELECT NodeID AS v FROM 文件標誌 WHERE 文件ID = 1"))
@@ -126,8 +126,8 @@ Public Class CatalogTests
                              Click(.cmdFileExtract)
                              Assert.Equal({"wudi1.txt", "wudi4.txt"}, Texts(.lstTextFile))
                              Assert.Empty(Column("SELECT 檔名ID AS v FROM 文件檔名 WHERE 檔名ID = 2"))
-                             Assert.Empty(Column("SELECT NodeID AS v FROM 文件標誌 WHERE 起始檔案 = 2"))
-                             Assert.Equal(3, Column("SELECT NodeID AS v FROM 文件標誌 WHERE 起始檔案 = 1").Count)
+                             Assert.Empty(Column("SELECT NodeID AS v FROM 文件標誌 WHERE 文件ID = 1 AND 起始檔案 = 2"))
+                             Assert.Equal(3, Column("SELECT NodeID AS v FROM 文件標誌 WHERE 文件ID = 1 AND 起始檔案 = 1").Count)
                          End With
                      End Sub)
     End Sub
@@ -143,16 +143,16 @@ Public Class CatalogTests
                              Assert.Empty(Column("SELECT NodeID AS v FROM 文件標誌 WHERE 樹狀結構ID = 2"))
 
                              Open(.tabSubTree_Link)
-                             Assert.Equal({"五帝本紀"}, Texts(.lstTreeLinkDoc))
+                             Assert.Equal({"五帝本紀", "夏本紀"}, Texts(.lstTreeLinkDoc))
                              Click(.cmdDeleteDocLink)
-                             Assert.Empty(Texts(.lstTreeLinkDoc))
-                             Assert.Empty(Column("SELECT NodeID AS v FROM 文件標誌 WHERE 樹狀結構ID = 1"))
+                             Assert.Equal({"夏本紀"}, Texts(.lstTreeLinkDoc))
+                             Assert.Empty(Column("SELECT NodeID AS v FROM 文件標誌 WHERE 樹狀結構ID = 1 AND 文件ID = 1"))
 
                              Open(.tabContextName) : Open(.tabSubContext_Link)
                              Assert.Equal("人物範本", .txtContextName_SubContextTemplateLink.Text)
                              Assert.Equal({"五帝本紀"}, Texts(.lstContextLinkDoc))
                              Click(.cmdDeleteDocLink_Context)
-                             Assert.Empty(Column("SELECT NodeID AS v FROM 文件標誌"))
+                             Assert.Empty(Column("SELECT NodeID AS v FROM 文件標誌 WHERE 文件ID = 1"))
                              Assert.Equal(3, Boxes.Count)
                          End With
                      End Sub)

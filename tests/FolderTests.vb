@@ -1,14 +1,5 @@
 Public Class FolderTests
     ''' <summary>
-    ''' Puts the selected structure of a catalog tab into a slot of a structure folder.
-    ''' </summary>
-    Private Sub PutTree(ByVal folderPage As TabPage, ByVal slot As RadioButton, ByVal put As Button)
-        Open(folderPage)
-        slot.Checked = True
-        Click(put)
-    End Sub
-
-    ''' <summary>
     ''' Takes out what a slot of a structure folder holds, the slot picked anew on the catalog tab.
     ''' </summary>
     Private Sub Extract(ByVal folderPage As TabPage, ByVal slot As RadioButton, ByVal extract As Button)
@@ -69,6 +60,45 @@ Public Class FolderTests
                              Click(MDICDP.FileKnowledgeMenuItem1)
                              Assert.Equal("知識結構夾一", TreeFolder(0).Text)
                              Assert.NotEqual(0, tfState(0).Opened)
+                         End With
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ADocumentGoesIntoAFolderShowsItsFilesAndComesOut()
+        RunOnLibrary(Sub()
+                         With frmCatalog
+                             Open(.tabSubDoc_DocFolder)
+                             .optFdDoc1_2.Checked = True
+                             Click(.cmdDocPut)
+                             Assert.Equal("2.五帝本紀", DocFolder(0).tabDoc2.Text)
+                             Assert.Equal("2.五帝本紀", .optFdDoc1_2.Text)
+                             Assert.Equal(Text1, atxDoc(0, 1).Text)
+
+                             Click(MDICDP.mnuFirstLineIndented)
+                             Assert.False(MDICDP.mnuFirstLineIndented.Checked)
+                             MDICDP.DocumentMenu.ShowDropDown()
+                             Click(MDICDP.mnuLoadTextFile)
+                             Assert.Equal("五帝本紀", frmDocLoad.txtDocName.Text)
+                             Assert.Equal({"wudi1.txt", "wudi2.txt"}, Texts(frmDocLoad.lstTextFile))
+                             frmDocLoad.lstTextFile.SelectedIndex = 1
+                             Click(frmDocLoad.cmdLoad)
+                             Assert.Contains("wudi2.txt", Boxes.Single())
+                             Assert.Equal(Text2, atxDoc(0, 1).Text)
+                             Assert.Equal(2, dState(0, 1).FileID)
+
+                             Click(.cmdDocExtract)
+                             Assert.Equal("", atxDoc(0, 1).Text)
+                             Assert.Equal("2.", .optFdDoc1_2.Text)
+                             Assert.True(DocFolder(0).IsDisposed)
+                             Assert.Equal("開啟文件夾一", MDICDP.FileDocMenuItem1.Text)
+
+                             Click(MDICDP.FileDocMenuItem2)
+                             Assert.Equal("文件夾二", DocFolder(1).Text)
+                             Assert.Equal("關閉文件夾二", MDICDP.FileDocMenuItem2.Text)
+                             Click(MDICDP.FileDocMenuItem2)
+                             Assert.True(DocFolder(1).IsDisposed)
+                             Assert.Equal(2, Boxes.Count)
                          End With
                      End Sub)
     End Sub

@@ -144,9 +144,25 @@ Module Harness
         GetType(Control).GetMethod("OnMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)})
     End Sub
 
+    Sub DoubleClick(ByVal c As Control)
+        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>
+    ''' A click on an item of a control's context menu, opened by a right click on the control.
+    ''' </summary>
+    Sub MenuClick(ByVal owner As Control, ByVal item As ToolStripItem)
+        Dim rightButtonUp = Message.Create(owner.Handle, &H205, IntPtr.Zero, New IntPtr(&H10001))
+        owner.GetType().GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(owner, {rightButtonUp})
+        Click(item)
+        owner.ContextMenuStrip.Close()
+    End Sub
+
     Sub DoubleClick(ByVal node As TreeNode)
         node.TreeView.SelectedNode = node
         GetType(TreeView).GetMethod("OnNodeMouseDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(node.TreeView, {New TreeNodeMouseClickEventArgs(node, MouseButtons.Left, 2, 0, 0)})
+        Application.DoEvents()
     End Sub
 
     ''' <summary>

@@ -28,7 +28,7 @@ Public Class StartTests
                          Assert.Equal({"詞典"}, Texts(frmCatalog.lstDictionary))
                          Assert.Equal({"黃帝情境"}, Texts(frmCatalog.lstContext))
                          Assert.Equal({"人物範本"}, Texts(frmCatalog.lstContextTemplate))
-                         Assert.Equal({"五帝本紀"}, Texts(frmCatalog.lstDoc))
+                         Assert.Equal({"五帝本紀", "夏本紀"}, Texts(frmCatalog.lstDoc))
                      End Sub)
     End Sub
 End Class
