@@ -157,4 +157,66 @@ Public Class CatalogTests
                          End With
                      End Sub)
     End Sub
+
+    <Fact>
+    Public Sub TakenNamesAreRefusedAndWhatAFolderShowsIsKept()
+        RunOnLibrary(Sub()
+                         With frmCatalog
+                             Open(.tabSubTree_Rename)
+                             .txtRenameTreeName.Text = "詞典"
+                             Click(.cmdRenameTree)
+                             Assert.Contains("知識結構【詞典】已存在", Boxes.Last())
+                             Open(.tabSubDoc_Raname)
+                             .txtRenameDocName.Text = "夏本紀"
+                             Click(.cmdRenameDoc)
+                             Assert.Contains("文件【夏本紀】已存在", Boxes.Last())
+
+                             PutTree(.tabSubTree_TreeFolder, .optFdTree1_1, .cmdTreePut)
+                             PutDoc("五帝本紀", .optFdDoc1_1)
+                             Dim refusals = {
+                                 Sub()
+                                     Open(.tabSubTree_Rename)
+                                     .txtRenameTreeName.Text = "漢書"
+                                     Click(.cmdRenameTree)
+                                 End Sub,
+                                 Sub()
+                                     Open(.tabSubTree_Delete)
+                                     Click(.cmdDeleteTree)
+                                 End Sub,
+                                 Sub()
+                                     Open(.tabSubTree_Link)
+                                     Click(.cmdDeleteDocLink)
+                                 End Sub,
+                                 Sub()
+                                     Open(.tabSubDoc_Raname)
+                                     .txtRenameDocName.Text = "周本紀"
+                                     Click(.cmdRenameDoc)
+                                 End Sub,
+                                 Sub()
+                                     Open(.tabSubDoc_Delete)
+                                     Click(.cmdDeleteDoc)
+                                 End Sub,
+                                 Sub()
+                                     Open(.tabSubDoc_Link)
+                                     Click(.cmdDeleteTreeLink)
+                                 End Sub,
+                                 Sub()
+                                     Open(.tabSubDoc_File)
+                                     .txtFileName_SubDocFile.Text = "new.txt"
+                                     Click(.cmdFileRename)
+                                 End Sub,
+                                 Sub() Click(.cmdFileExtract)}
+                             For Each refusal In refusals
+                                 Dim shown = Boxes.Count
+                                 refusal()
+                                 Assert.Contains("正在使用中", Boxes.Last())
+                                 Assert.True(Boxes.Count > shown)
+                             Next
+                             Assert.Equal({"史記"}, Column("SELECT 名稱 AS v FROM 知識結構 WHERE ID = 1"))
+                             Assert.Equal({"五帝本紀"}, Column("SELECT 名稱 AS v FROM 文件 WHERE ID = 1"))
+                             Assert.Equal({"wudi1.txt", "wudi2.txt"}, Column("SELECT 名稱 AS v FROM 文件檔名 WHERE 文件ID = 1 ORDER BY 序號"))
+                             Assert.Equal(5, Column("SELECT NodeID AS v FROM 文件標誌").Count)
+                         End With
+                     End Sub)
+    End Sub
 End Class

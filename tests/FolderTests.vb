@@ -102,4 +102,34 @@ Public Class FolderTests
                          End With
                      End Sub)
     End Sub
+
+    <Fact>
+    Public Sub ClosingAFolderThatHoldsSomethingAsksAndHandsOnTheCurrentFolder()
+        RunOnLibrary(Sub()
+                         With frmCatalog
+                             PutTree(.tabSubDic_TreeFolder, .optFdTree2_1_Dic, .cmdDicPut)
+                             PutTree(.tabSubTree_TreeFolder, .optFdTree1_1, .cmdTreePut)
+                             Assert.Equal(0, tfIndex)
+                             Answer("Cancel")
+                             Click(MDICDP.FileKnowledgeMenuItem1)
+                             Assert.False(TreeFolder(0).IsDisposed)
+                             Assert.True(tState(0, 0).Visible)
+                             Click(MDICDP.FileKnowledgeMenuItem1)
+                             Assert.True(TreeFolder(0).IsDisposed)
+                             Assert.False(tState(0, 0).Visible)
+                             Assert.Equal(1, tfIndex)
+                             Assert.Equal("1.", .optFdTree1_1.Text)
+                             Assert.False(.cmdTreeExtract.Enabled)
+
+                             PutDoc("五帝本紀", .optFdDoc1_1)
+                             Answer("Cancel")
+                             Click(MDICDP.FileDocMenuItem1)
+                             Assert.False(DocFolder(0).IsDisposed)
+                             Click(MDICDP.FileDocMenuItem1)
+                             Assert.True(DocFolder(0).IsDisposed)
+                             Assert.Equal(-1, dfIndex)
+                             Assert.Equal(4, Boxes.Count)
+                         End With
+                     End Sub)
+    End Sub
 End Class

@@ -19,22 +19,24 @@ Module Library
         "INSERT INTO 文件標誌 VALUES (1, 4, 1, 1, 0, 1, 28), (2, 2, 1, 1, 15, 1, 17), (4, 2, 1, 1, 4, 1, 6), (1, 3, 1, 2, 0, 2, 6), (1, 4, 2, 1, 2, 1, 5)"}
 
     ''' <summary>
-    ''' Runs the body on the library, its text files written.
+    ''' Runs the body on the library, its text files written, after the statements given.
     ''' </summary>
-    Sub RunOnLibrary(ByVal body As Action)
+    Sub RunOnLibrary(ByVal body As Action, ByVal ParamArray more() As String)
         Run(Sub()
                 WriteText("wudi1.txt", Text1)
                 WriteText("wudi2.txt", Text2)
                 WriteText("xia.txt", Text3)
                 body()
-            End Sub, Seed)
+            End Sub, Seed.Concat(more).ToArray())
     End Sub
 
     ''' <summary>
-    ''' Puts the selected structure of a catalog tab into a slot of a structure folder.
+    ''' Puts the selected structure of a catalog tab into a slot of a structure folder, the slot
+    ''' picked anew.
     ''' </summary>
     Sub PutTree(ByVal folderPage As TabPage, ByVal slot As RadioButton, ByVal put As Button)
         Open(folderPage)
+        slot.Checked = False
         slot.Checked = True
         Click(put)
     End Sub

@@ -57,4 +57,49 @@ Public Class RetrievalTests
                          Assert.Equal(1, tlstTreeR(0).Nodes(0).Nodes(0).Nodes.Count)
                      End Sub)
     End Sub
+
+    <Fact>
+    Public Sub TermDefinitionsAreFoundByTheirNameToo()
+        RunOnLibrary(Sub()
+                         PutDoc("五帝本紀", frmCatalog.optFdDoc1_1)
+                         Click(MDICDP.FileRetrievalMenuItem)
+                         atxDoc(0, 0).Select(0, 2)
+                         MenuClick(atxDoc(0, 0), DocFolder(0).RetrievalTree)
+                         Dim found = tlstTreeR(0).Nodes(0)
+                         Assert.Equal({"文章結構", "字詞釋義"}, Texts(found.Nodes))
+                         Assert.Equal({"詞典/黃帝"}, Texts(found.Nodes(1).Nodes))
+                     End Sub, "UPDATE 樹狀結構 SET Brother = 3 WHERE 樹狀結構ID = 2 AND 節點ID = 2",
+                              "INSERT INTO 樹狀結構 VALUES (2, 3, '黃帝', 1, -1, -1)",
+                              "INSERT INTO 文件標誌 VALUES (2, 3, 2, 1, 0, 1, 2)")
+    End Sub
+
+    <Fact>
+    Public Sub LookingUpWhenEveryFolderIsFullOnlyTellsTheUser()
+        RunOnLibrary(Sub()
+                         With frmCatalog
+                             For Each slot In {.optFdDoc1_1, .optFdDoc1_2, .optFdDoc1_3, .optFdDoc1_4, .optFdDoc2_1, .optFdDoc2_2, .optFdDoc2_3, .optFdDoc2_4}
+                                 PutDoc("夏本紀", slot)
+                             Next
+                             For Each slot In {.optFdTree1_1_Dic, .optFdTree1_2_Dic, .optFdTree1_3_Dic, .optFdTree1_4_Dic, .optFdTree2_1_Dic, .optFdTree2_2_Dic, .optFdTree2_3_Dic, .optFdTree2_4_Dic}
+                                 PutTree(.tabSubDic_TreeFolder, slot, .cmdDicPut)
+                             Next
+                         End With
+                         Click(MDICDP.FileRetrievalMenuItem)
+                         atxDoc(1, 3).Select(2, 3)
+                         MenuClick(atxDoc(1, 3), DocFolder(1).RetrievalTree)
+                         Dim article = tlstTreeR(0).Nodes(0).Nodes(0).Nodes(0)
+                         article.Expand()
+                         tlstTreeR(0).SelectedNode = article
+                         Click(frmRetrieval.LookupDoc)
+                         Assert.Contains("知識結構已滿", Boxes.Single())
+                         tlstTreeR(0).SelectedNode = article.Nodes(0)
+                         Click(frmRetrieval.LookupDoc)
+                         Assert.Contains("文件夾已滿", Boxes.Last())
+                         Assert.Equal(2, Boxes.Count)
+                         For i = 0 To 7
+                             Assert.Equal("詞典", tState(i \ 4, i Mod 4).Caption)
+                             Assert.Equal("夏本紀", dState(i \ 4, i Mod 4).Caption)
+                         Next
+                     End Sub)
+    End Sub
 End Class
