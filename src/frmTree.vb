@@ -39,9 +39,11 @@ Public Class frmTree
 
         tfState(fIndex).Opened = 0
 
+        ' The look-ups pass over trees that are Nothing, so a closed folder's trees go too.
         For i = 0 To 3
             tState(fIndex, i).Visible = False
             tState(fIndex, i).Caption = ""
+            tlstTree(fIndex, i) = Nothing
         Next i
 
         If tfIndex = fIndex Then            '若關閉(現時知識結構夾)

@@ -1,11 +1,9 @@
 Public Class FolderTests
     ''' <summary>
-    ''' Takes out what a slot of a structure folder holds, the slot picked anew on the catalog tab.
+    ''' Takes out what a slot of a structure folder holds.
     ''' </summary>
     Private Sub Extract(ByVal folderPage As TabPage, ByVal slot As RadioButton, ByVal extract As Button)
-        Open(folderPage)
-        slot.Checked = False
-        slot.Checked = True
+        PickSlot(folderPage, slot)
         Assert.True(extract.Enabled)
         Click(extract)
     End Sub
@@ -41,7 +39,7 @@ Public Class FolderTests
                              Open(.tabContextTemplate)
                              Extract(.tabSubContext_TreeFolder, .optFdTree1_4_Context, .cmdContextExtract)
                              Assert.Equal("2.", TreeFolder(0).tabTree2.Text)
-                             Assert.Empty(tlstTree(0, 1).Nodes)
+                             Assert.Null(tlstTree(0, 1))
                              Assert.Equal("開啟知識結構夾一", MDICDP.FileKnowledgeMenuItem1.Text)
                              Assert.Equal(0, tfState(0).Opened)
                              Assert.True(TreeFolder(0).IsDisposed)

@@ -31,25 +31,30 @@ Module Library
     End Sub
 
     ''' <summary>
-    ''' Puts the selected structure of a catalog tab into a slot of a structure folder, the slot
-    ''' picked anew.
+    ''' Picks a folder slot on a catalog tab anew, as a user does by clicking another slot first:
+    ''' the catalog's tabs share the slot last picked on any of them.
     ''' </summary>
-    Sub PutTree(ByVal folderPage As TabPage, ByVal slot As RadioButton, ByVal put As Button)
+    Sub PickSlot(ByVal folderPage As TabPage, ByVal slot As RadioButton)
         Open(folderPage)
         slot.Checked = False
         slot.Checked = True
+    End Sub
+
+    ''' <summary>
+    ''' Puts the selected structure of a catalog tab into a slot of a structure folder.
+    ''' </summary>
+    Sub PutTree(ByVal folderPage As TabPage, ByVal slot As RadioButton, ByVal put As Button)
+        PickSlot(folderPage, slot)
         Click(put)
     End Sub
 
     ''' <summary>
-    ''' Puts a document into a slot of a document folder, the slot picked anew.
+    ''' Puts a document into a slot of a document folder.
     ''' </summary>
     Sub PutDoc(ByVal name As String, ByVal slot As RadioButton)
         With frmCatalog
             .lstDoc.SelectedIndex = .lstDoc.FindStringExact(name)
-            Open(.tabSubDoc_DocFolder)
-            slot.Checked = False
-            slot.Checked = True
+            PickSlot(.tabSubDoc_DocFolder, slot)
             Click(.cmdDocPut)
         End With
     End Sub

@@ -1,12 +1,20 @@
 Public Class RetrievalTests
+    ''' <summary>
+    ''' Opens the retrieval folder and asks what refers to a range of a document folder's tab,
+    ''' from the tab's own menu; gives the root of the results.
+    ''' </summary>
+    Private Function Retrieve(ByVal folder As Integer, ByVal tab As Integer, ByVal start As Integer, ByVal length As Integer) As TreeNode
+        Click(MDICDP.FileRetrievalMenuItem)
+        atxDoc(folder, tab).Select(start, length)
+        MenuClick(atxDoc(folder, tab), DocFolder(folder).RetrievalTree)
+        Return tlstTreeR(0).Nodes(0)
+    End Function
+
     <Fact>
     Public Sub RetrievalListsWhatRefersToASelectionAndOpensIt()
         RunOnLibrary(Sub()
                          PutDoc("五帝本紀", frmCatalog.optFdDoc1_1)
-                         Click(MDICDP.FileRetrievalMenuItem)
-                         atxDoc(0, 0).Select(4, 13)
-                         MenuClick(atxDoc(0, 0), DocFolder(0).RetrievalTree)
-                         Dim found = tlstTreeR(0).Nodes(0)
+                         Dim found = Retrieve(0, 0, 4, 13)
                          Assert.Equal("少典之子，姓公孫，名曰軒……", found.Text)
                          Assert.Equal("1." & found.Text, frmRetrieval.tabTree1.Text)
                          Assert.Equal({"文章結構", "字詞釋義", "情境指涉"}, Texts(found.Nodes))
@@ -39,10 +47,7 @@ Public Class RetrievalTests
                          Click(MDICDP.mnuLoadTextFile)
                          frmDocLoad.lstTextFile.SelectedIndex = 1
                          Click(frmDocLoad.cmdLoad)
-                         Click(MDICDP.FileRetrievalMenuItem)
-                         atxDoc(0, 0).Select(0, 6)
-                         MenuClick(atxDoc(0, 0), DocFolder(0).RetrievalTree)
-                         Dim biographies = tlstTreeR(0).Nodes(0).Nodes(0).Nodes(0)
+                         Dim biographies = Retrieve(0, 0, 0, 6).Nodes(0).Nodes(0)
                          Assert.Equal("史記/列傳", biographies.Text)
                          biographies.Expand()
 
@@ -62,10 +67,7 @@ Public Class RetrievalTests
     Public Sub TermDefinitionsAreFoundByTheirNameToo()
         RunOnLibrary(Sub()
                          PutDoc("五帝本紀", frmCatalog.optFdDoc1_1)
-                         Click(MDICDP.FileRetrievalMenuItem)
-                         atxDoc(0, 0).Select(0, 2)
-                         MenuClick(atxDoc(0, 0), DocFolder(0).RetrievalTree)
-                         Dim found = tlstTreeR(0).Nodes(0)
+                         Dim found = Retrieve(0, 0, 0, 2)
                          Assert.Equal({"文章結構", "字詞釋義"}, Texts(found.Nodes))
                          Assert.Equal({"詞典/黃帝"}, Texts(found.Nodes(1).Nodes))
                      End Sub, "UPDATE 樹狀結構 SET Brother = 3 WHERE 樹狀結構ID = 2 AND 節點ID = 2",
@@ -84,10 +86,7 @@ Public Class RetrievalTests
                                  PutTree(.tabSubDic_TreeFolder, slot, .cmdDicPut)
                              Next
                          End With
-                         Click(MDICDP.FileRetrievalMenuItem)
-                         atxDoc(1, 3).Select(2, 3)
-                         MenuClick(atxDoc(1, 3), DocFolder(1).RetrievalTree)
-                         Dim article = tlstTreeR(0).Nodes(0).Nodes(0).Nodes(0)
+                         Dim article = Retrieve(1, 3, 2, 3).Nodes(0).Nodes(0)
                          article.Expand()
                          tlstTreeR(0).SelectedNode = article
                          Click(frmRetrieval.LookupDoc)

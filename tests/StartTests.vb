@@ -21,7 +21,7 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Public Sub CatalogListsWhatTheDatabaseHolds()
+    Public Sub CatalogListsWhatTheDatabaseHoldsAndHidesWhenClosed()
         RunOnLibrary(Sub()
                          Assert.True(frmCatalog.Visible)
                          Assert.Equal({"史記"}, Texts(frmCatalog.lstTree))
@@ -29,6 +29,15 @@ Public Class StartTests
                          Assert.Equal({"黃帝情境"}, Texts(frmCatalog.lstContext))
                          Assert.Equal({"人物範本"}, Texts(frmCatalog.lstContextTemplate))
                          Assert.Equal({"五帝本紀", "夏本紀"}, Texts(frmCatalog.lstDoc))
+                         Assert.Equal("1.", frmCatalog.optFdTree2_1_Context.Text)
+
+                         Dim catalog = frmCatalog
+                         catalog.Close()
+                         Application.DoEvents()
+                         Assert.False(catalog.Visible Or catalog.IsDisposed)
+                         Assert.Equal("開啟目錄夾", MDICDP.FileCatalogMenuItem.Text)
+                         Click(MDICDP.FileCatalogMenuItem)
+                         Assert.True(catalog.Visible)
                      End Sub)
     End Sub
 End Class
