@@ -100,7 +100,7 @@ Namespace Microsoft.Office.Interop.Access.Dao
         ''' </summary>
         Friend Function IndexColumns(ByVal table As String, ByVal name As String) As String()
             Dim columns As List(Of String) = Nothing
-            Dim rows = Read("PRAGMA index_info(""" & (table & "." & name).Replace("""", """""") & """)", New Object() {}, columns)
+            Dim rows = Read("PRAGMA index_info(" & Recordset.Quote(table & "." & name) & ")", New Object() {}, columns)
             If rows.Count = 0 Then Throw New ArgumentException("'" & name & "' 不是資料表 '" & table & "' 的索引。")
             rows.Sort(Function(a, b) CLng(a(0)).CompareTo(CLng(b(0))))
             Return rows.ConvertAll(Function(r) CStr(r(2))).ToArray()

@@ -37,7 +37,7 @@ Namespace Microsoft.Office.Interop.Access.Dao
             If table IsNot Nothing Then columns.RemoveAt(columns.Count - 1)
         End Sub
 
-        Private Shared Function Quote(ByVal name As String) As String
+        Friend Shared Function Quote(ByVal name As String) As String
             Return """" & name.Replace("""", """""") & """"
         End Function
 
