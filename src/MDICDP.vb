@@ -292,7 +292,7 @@ Public Class MDICDP
         If e.ClickedItem.Text <> ddFontSize.Text Then
             ddFontSize.Text = e.ClickedItem.Text
 
-            If dState(dfIndex, dtIndex).Visible Then
+            If dfIndex >= 0 AndAlso dState(dfIndex, dtIndex).Visible Then
                 atxDoc(dfIndex, dtIndex).SelectionFont = New Font(atxDoc(dfIndex, dtIndex).Font.FontFamily _
                                     , CInt(ddFontSize.Text))
             End If
@@ -302,7 +302,7 @@ Public Class MDICDP
 
     Private Sub ddTextColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ddTextColor.Click
         ' A click reapplies the last chosen colour. Opening the drop-down chooses a new one.
-        If dState(dfIndex, dtIndex).Visible Then
+        If dfIndex >= 0 AndAlso dState(dfIndex, dtIndex).Visible Then
             atxDoc(dfIndex, dtIndex).SelectionColor = txtTextColor.BackColor
         End If
     End Sub
@@ -310,7 +310,7 @@ Public Class MDICDP
     Private Sub ddTextColor_DropDownOpening(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ddTextColor.DropDownOpening
         If valnevikColorDialog.ShowDialog() <> DialogResult.Cancel Then
             txtTextColor.BackColor = valnevikColorDialog.Color
-            If dState(dfIndex, dtIndex).Visible Then
+            If dfIndex >= 0 AndAlso dState(dfIndex, dtIndex).Visible Then
                 atxDoc(dfIndex, dtIndex).SelectionColor = txtTextColor.BackColor
             End If
         End If

@@ -60,6 +60,7 @@ Module TextFile
         Dim r As DocState
         Dim rtxDoc As RichTextBox
         Dim tvwTree As TreeView
+        If tf < 0 Or tt < 0 Or df < 0 Or dt < 0 Then Exit Sub
         tf0 = tState(tf, tt).ID
         r = dState(df, dt)
         rtxDoc = atxDoc(df, dt)

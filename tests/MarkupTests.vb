@@ -46,6 +46,32 @@ Public Class MarkupTests
     End Sub
 
     <Fact>
+    Public Sub FontColourAndMarkingWithoutAFolderOfTheirKindChangeNoDocumentAndStoreNothing()
+        RunOnLibrary(Sub()
+                         Dim marks = Column("SELECT COUNT(*) AS v FROM 文件標誌").Single()
+                         MDICDP.ddFontSize.ShowDropDown()
+                         Click(MDICDP.ddFontSize.DropDownItems(3))
+                         MDICDP.ddTextColor.ShowDropDown()
+                         Application.DoEvents()
+                         Click(MDICDP.ddTextColor)
+                         Assert.Equal("18", MDICDP.ddFontSize.Text)
+                         Assert.Equal(Color.Black.ToArgb(), MDICDP.txtTextColor.BackColor.ToArgb())
+
+                         PutDoc("五帝本紀", frmCatalog.optFdDoc1_1)
+                         Click(MDICDP.AllowEdited)
+                         atxDoc(0, 0).Select(9, 3)
+                         Click(MDICDP.EditMarkup)
+                         MenuClick(atxDoc(0, 0), DocFolder(0).Markup)
+                         Click(MDICDP.FileDocMenuItem1)
+                         PutTree(frmCatalog.tabSubTree_TreeFolder, frmCatalog.optFdTree1_1, frmCatalog.cmdTreePut)
+                         tlstTree(0, 0).SelectedNode = Node(tlstTree(0, 0), "列傳")
+                         Click(MDICDP.EditMarkup)
+                         Assert.Equal(marks, Column("SELECT COUNT(*) AS v FROM 文件標誌").Single())
+                         Assert.False(MDICDP.IsDisposed)
+                     End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ADocumentSelectionFindsItsNodesInEveryTreeAndTheirRangesInOtherDocuments()
         RunOnLibrary(Sub()
                          OpenFolders()
