@@ -108,7 +108,7 @@ Module Database
         rsTextFile = dbVALNEVIK.OpenRecordset(qry)
 
         ' With no rows the list stays cleared and nothing is selected.
-        If rsTextFile.RecordCount = 0 Then Exit Sub
+        If rsTextFile.RecordCount = 0 Then rsTextFile.Close() : Exit Sub
 
         rsTextFile.MoveFirst()
         While Not rsTextFile.EOF
@@ -131,7 +131,7 @@ Module Database
 
         rsContextName = dbVALNEVIK.OpenRecordset(qry)
 
-        If rsContextName.RecordCount = 0 Then Exit Sub
+        If rsContextName.RecordCount = 0 Then rsContextName.Close() : Exit Sub
 
         rsContextName.MoveFirst()
         While Not rsContextName.EOF
@@ -210,7 +210,7 @@ Module Database
 
         rsTreeLinkName = dbVALNEVIK.OpenRecordset(qry)
 
-        If rsTreeLinkName.RecordCount = 0 Then Exit Sub
+        If rsTreeLinkName.RecordCount = 0 Then rsTreeLinkName.Close() : Exit Sub
 
         rsTreeLinkName.MoveFirst()
         While Not rsTreeLinkName.EOF
@@ -234,7 +234,7 @@ Module Database
 
         rsLinkedDocName = dbVALNEVIK.OpenRecordset(qry)
 
-        If rsLinkedDocName.RecordCount = 0 Then Exit Sub
+        If rsLinkedDocName.RecordCount = 0 Then rsLinkedDocName.Close() : Exit Sub
 
         rsLinkedDocName.MoveFirst()
         While Not rsLinkedDocName.EOF

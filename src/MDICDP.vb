@@ -51,7 +51,7 @@ Public Class MDICDP
         End If
     End Sub
 
-    Private Sub ShowDoc2(ByVal sender As Object, ByVal e As System.EventArgs) Handles FileDocMenuItem2.Click, OpenToolStripButton.Click
+    Private Sub ShowDoc2(ByVal sender As Object, ByVal e As System.EventArgs) Handles FileDocMenuItem2.Click
         If dfState(1).Opened = 0 Then
             dfIndex = 1
             DocFolder(dfIndex) = New frmDoc

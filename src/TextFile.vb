@@ -168,13 +168,13 @@ Module TextFile
         nname = tvwTree.SelectedNode.Text
         df0 = r.FileID
         sb = r.FileID
-        ' With no selection the search covers the whole file, from 0 to Integer.MaxValue. Both
+        ' With no selection the search covers the whole file, from -1 to Integer.MaxValue. Both
         ' bounds are strict, so only ranges lying strictly inside are painted.
         If rtxDoc.SelectionLength > 0 Then
             nh = rtxDoc.SelectionStart
             se = nh + rtxDoc.SelectionLength
         Else
-            nh = 0
+            nh = -1
             se = Integer.MaxValue
         End If
 
@@ -184,7 +184,7 @@ Module TextFile
         SQLString = SQLString + "FROM 知識結構 INNER JOIN (樹狀結構 INNER JOIN 文件標誌 ON (樹狀結構.節點ID = 文件標誌.NodeID) AND (樹狀結構.樹狀結構ID = 文件標誌.樹狀結構ID)) ON 知識結構.ID = 樹狀結構.樹狀結構ID " + _
                       "WHERE 知識結構.範本=" & rt.ID & " AND 樹狀結構.名稱=""" & Replace(nname, """", """""") & """ AND 文件ID=" & r.ID & " AND 起始檔案=" & r.FileID & " AND 起始位置>" & nh & " AND 終結檔案=" & r.FileID & " AND 終結位置<" & se
         tbMarku = dbVALNEVIK.OpenRecordset(SQLString)
-        If tbMarku.RecordCount = 0 Then Exit Sub
+        If tbMarku.RecordCount = 0 Then tbMarku.Close() : Exit Sub
 
         tbMarku.MoveFirst()
         Do While Not tbMarku.EOF
@@ -234,7 +234,8 @@ Module TextFile
         ElseIf TypeOf EditControl Is TreeView Then
             Clipboard.SetText(EditControl.SelectedNode.Text)
         ElseIf TypeOf EditControl Is RichTextBox Then
-            Clipboard.SetText(EditControl.SelectedText)
+            ' With an empty selection the clipboard is left unchanged.
+            If EditControl.SelectedText <> "" Then Clipboard.SetText(EditControl.SelectedText)
         End If
     End Sub
 

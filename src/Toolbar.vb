@@ -9,7 +9,7 @@ Module Toolbar
 
         For i = 0 To 1
             For j = 0 To 3
-                If atxDoc(i, j) IsNot Nothing Then HighLightTextFileContext(tfIndex, ttIndex, dfIndex, dtIndex)
+                If atxDoc(i, j) IsNot Nothing Then HighLightTextFileContext(tfIndex, ttIndex, i, j)
             Next
         Next
 
@@ -43,7 +43,7 @@ Module Toolbar
 
         For k = 0 To 1
             For l = 0 To 3
-                If i <> dfIndex Or j <> dtIndex Then
+                If k <> dfIndex Or l <> dtIndex Then
                     If atxDoc(k, l) IsNot Nothing Then HighLightTextFile(tfIndex, ttIndex, k, l)
                 End If
             Next

@@ -218,15 +218,16 @@ Module TreeData
             ' A markup starting after the edit point moves as a whole, while one starting at or
             ' before it but ending after it only has its end moved. Inserting 5 characters at 10
             ' turns 12–20 into 17–25 and 8–15 into 8–20, and deleting 5 at 10 turns 17–25 back
-            ' into 12–20.
+            ' into 12–20. A start or end inside the deleted text goes to the edit point, so
+            ' deleting 5 at 10 turns 12–20 into 10–15 and 8–13 into 8–10.
             If rs.Fields("[起始位置]").Value > SelStart Then
                 rs.Edit()
-                rs.Fields("[起始位置]").Value = rs.Fields("[起始位置]").Value + inc
-                rs.Fields("[終結位置]").Value = rs.Fields("[終結位置]").Value + inc
+                rs.Fields("[起始位置]").Value = Math.Max(rs.Fields("[起始位置]").Value + inc, SelStart)
+                rs.Fields("[終結位置]").Value = Math.Max(rs.Fields("[終結位置]").Value + inc, SelStart)
                 rs.Update()
             Else
                 rs.Edit()
-                rs.Fields("[終結位置]").Value = rs.Fields("[終結位置]").Value + inc
+                rs.Fields("[終結位置]").Value = Math.Max(rs.Fields("[終結位置]").Value + inc, SelStart)
                 rs.Update()
             End If
             rs.MoveNext()
@@ -360,6 +361,7 @@ Module TreeData
             Loop Until rc.EOF
 
         End If
+        rc.Close()
 
 
         'Corer with [Selection]
@@ -412,6 +414,7 @@ Module TreeData
                     rc.MoveNext()
                 Loop Until rc.EOF
             End If
+            rc.Close()
 
         End If
 
@@ -467,6 +470,7 @@ Module TreeData
             Loop Until rc.EOF
 
         End If
+        rc.Close()
 
         If twd.Nodes(0).GetNodeCount(False) <> 0 Then
             twd.Nodes(0).Expand()

@@ -283,7 +283,7 @@ Partial Public Class frmCatalog
 
             End Select
 
-            cmdRenameDoc.Enabled = True
+            cmdRenameDoc.Enabled = txtRenameDocName.Text.Length > 0
             cmdGetFileName.Enabled = True
             cmdDeleteDoc.Enabled = True
 

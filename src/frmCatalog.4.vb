@@ -364,9 +364,9 @@ Partial Public Class frmCatalog
                 Case "更名" : txtTreeName_SubTreeRename.Text = Tree.Caption
                 Case "刪除" : txtTreeName_SubTreeDelete.Text = Tree.Caption
             End Select
-            ' Rename needs a name in the rename tab's box. That box is filled only when the rename
-            ' tab is current or was visited.
-            If txtTreeName_SubTreeRename.Text.Length > 0 Then
+            ' Rename needs a name in the rename tab's box and a new name. That box is filled only
+            ' when the rename tab is current or was visited.
+            If txtRenameTreeName.Text.Length > 0 And txtTreeName_SubTreeRename.Text.Length > 0 Then
                 cmdRenameTree.Enabled = True
             Else
                 cmdRenameTree.Enabled = False
@@ -486,6 +486,10 @@ Partial Public Class frmCatalog
     Private Sub txtRenameTreeName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtRenameTreeName.TextChanged
         '在兩處更名都需要
         cmdRenameTree.Enabled = (txtRenameTreeName.Text.Length > 0) And (txtTreeName_SubTreeRename.Text.Length > 0)
+    End Sub
+
+    Private Sub txtRenameDocName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtRenameDocName.TextChanged
+        cmdRenameDoc.Enabled = (txtRenameDocName.Text.Length > 0) And (lstDoc.SelectedIndex >= 0)
     End Sub
 
     Private Sub txtFileName_SubDocFile_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtFileName_SubDocFile.TextChanged

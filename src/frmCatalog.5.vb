@@ -111,8 +111,8 @@ Partial Public Class frmCatalog
                     txtDicName_SubDicDelete.Text = GlobalCode.Dictionary.Caption
             End Select
             ' The rename box is filled only while the rename tab is active, so the rename button
-            ' stays off for selections made on other tabs.
-            If txtDicName_SubDicRename.Text.Length > 0 Then
+            ' stays off for selections made on other tabs, and while no new name is given.
+            If txtRenameDicName.Text.Length > 0 And txtDicName_SubDicRename.Text.Length > 0 Then
                 cmdRenameDictionary.Enabled = True
             Else
                 cmdRenameDictionary.Enabled = False
@@ -312,9 +312,9 @@ Partial Public Class frmCatalog
                 Case "刪除"
                     txtContextName_SubContextDelete.Text = GlobalCode.Context.Caption
             End Select
-            ' As with dictionaries, the rename button depends on the rename box, which is only
-            ' filled on the rename tab.
-            If txtContextName_SubContextRename.Text.Length > 0 Then
+            ' As with dictionaries, the rename button depends on the new name and the rename box,
+            ' which is only filled on the rename tab.
+            If txtRenameContextName.Text.Length > 0 And txtContextName_SubContextRename.Text.Length > 0 Then
                 cmdRenameContext.Enabled = True
             Else
                 cmdRenameContext.Enabled = False
@@ -347,7 +347,7 @@ Partial Public Class frmCatalog
                 Case "刪除"
                     txtContextName_SubContextDelete.Text = GlobalCode.ContextTemplate.Caption
             End Select
-            If txtContextName_SubContextRename.Text.Length > 0 Then
+            If txtRenameContextName.Text.Length > 0 And txtContextName_SubContextRename.Text.Length > 0 Then
                 cmdRenameContext.Enabled = True
             Else
                 cmdRenameContext.Enabled = False

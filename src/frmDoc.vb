@@ -49,10 +49,11 @@ Public Class frmDoc
         Next i
 
         ' 1 - dfIndex assumes exactly two folders, 0 and 1, so closing the current folder hands
-        ' that role to the other one if it is open.
+        ' that role, with the page it shows, to the other one if it is open.
         If dfIndex = fIndex Then            '若關閉(現時文件夾)
             If dfState(1 - dfIndex).Opened Then
                 dfIndex = 1 - dfIndex       '設定另一紙夾為現時文件夾
+                dtIndex = DocFolder(dfIndex).tIndex
             Else
                 dfIndex = -1                '設定無紙夾為現時文件夾
                 dtIndex = 0                 '設定現時文件頁1為現時文件頁
@@ -259,6 +260,7 @@ Public Class frmDoc
             ' text instead of replacing it. Only plain text is pasted, as Unicode, which keeps the
             ' Chinese characters that the ANSI Text format turns into ? under Mono.
             tx.SelectionStart = tx.SelectionStart + tx.SelectionLength
+            tx.SelectionLength = 0
             tx.SelectedText = CType(iData.GetData(DataFormats.UnicodeText), String)
         End If
     End Sub

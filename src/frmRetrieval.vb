@@ -121,6 +121,7 @@ Public Class frmRetrieval
                     rsTree_Doc.MoveNext()
                 Loop Until rsTree_Doc.EOF
             End If
+            rsTree_Doc.Close()
         End If
     End Sub
     Private Sub TreeView1_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TreeView1.MouseClick, TreeView2.MouseClick, TreeView3.MouseClick, TreeView4.MouseClick

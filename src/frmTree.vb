@@ -49,6 +49,7 @@ Public Class frmTree
         If tfIndex = fIndex Then            '若關閉(現時知識結構夾)
             If tfState(1 - tfIndex).Opened Then
                 tfIndex = 1 - tfIndex       '設定另一紙夾為現時知識結構夾
+                ttIndex = TreeFolder(tfIndex).tIndex
             Else
                 tfIndex = -1                '設定無紙夾為現時知識結構夾
                 ttIndex = 0

@@ -18,6 +18,10 @@ Public Class CatalogTests
         Assert.Single(Column("SELECT ID AS v FROM 知識結構 WHERE 名稱 = '新結構'"))
 
         Open(renamePage)
+        renameBox.Text = ""
+        list.SelectedIndex = 0
+        Assert.False(rename.Enabled)
+        list.SelectedIndex = list.FindStringExact("新結構")
         renameBox.Text = "改名結構"
         Click(rename)
         Assert.Equal("改名結構", list.SelectedItem.ToString())
@@ -80,6 +84,7 @@ Public Class CatalogTests
                              Assert.Single(Column("SELECT ID AS v FROM 文件 WHERE 名稱 = '殷本紀'"))
 
                              Open(.tabSubDoc_Raname)
+                             Assert.False(.cmdRenameDoc.Enabled)
                              .txtRenameDocName.Text = "周本紀"
                              Click(.cmdRenameDoc)
                              Assert.Equal({"五帝本紀", "夏本紀", "周本紀"}, Texts(.lstDoc))

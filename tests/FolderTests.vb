@@ -97,6 +97,10 @@ Public Class FolderTests
                              Click(MDICDP.FileDocMenuItem2)
                              Assert.True(DocFolder(1).IsDisposed)
                              Assert.Equal(2, Boxes.Count)
+
+                             Click(MDICDP.OpenToolStripButton)
+                             Assert.Equal("文件夾一", DocFolder(0).Text)
+                             Assert.True(DocFolder(1).IsDisposed)
                          End With
                      End Sub)
     End Sub
@@ -128,6 +132,14 @@ Public Class FolderTests
                              Assert.True(DocFolder(1).IsDisposed)
                              Assert.Equal(0, dfIndex)
                              Assert.Equal(4, Boxes.Count)
+
+                             PutDoc("夏本紀", .optFdDoc2_2)
+                             Click(MDICDP.FileDocMenuItem2)
+                             Assert.Equal({0, 0}, {dfIndex, dtIndex})
+                             PutTree(.tabSubDic_TreeFolder, .optFdTree2_2_Dic, .cmdDicPut)
+                             PutTree(.tabSubTree_TreeFolder, .optFdTree1_1, .cmdTreePut)
+                             Click(MDICDP.FileKnowledgeMenuItem1)
+                             Assert.Equal({1, 1}, {tfIndex, ttIndex})
                          End With
                      End Sub)
     End Sub

@@ -101,6 +101,7 @@ Public Class MarkupTests
                          Open(frmCatalog.tabContextTemplate)
                          PutTree(frmCatalog.tabSubContext_TreeFolder, frmCatalog.optFdTree1_3_Context, frmCatalog.cmdContextPut)
                          atxDoc(0, 0).SelectionBackColor = Color.Empty
+                         DocFolder(0).tabDoc.SelectedIndex = 1
                          DoubleClick(Node(tlstTree(0, 2), "人名"))
                          Assert.Equal({4, 0}, {atxDoc(0, 0).SelectionStart, atxDoc(0, 0).SelectionLength})
                          Assert.Equal(MDICDP.txtMarkupColor.BackColor, atxDoc(0, 0).SelectionBackColor)
@@ -116,7 +117,7 @@ Public Class MarkupTests
                          atx.Select(0, 2)
                          MenuClick(atx, DocFolder(0).CopyText)
                          Assert.Equal("黃帝", Clipboard.GetText())
-                         atx.Select(9, 0)
+                         atx.Select(7, 2)
                          MenuClick(atx, DocFolder(0).PasteText)
                          Assert.Equal(Text1.Insert(9, "黃帝"), atx.Text)
 
@@ -129,6 +130,10 @@ Public Class MarkupTests
                          MenuClick(atx, DocFolder(0).FixDelete)
                          Assert.Equal(Text1.Insert(9, "黃帝").Remove(13, 2), ReadText("wudi1.txt"))
                          Assert.Equal({"1,0-1,28", "1,15-1,17", "1,4-1,6", "2,0-2,6"}, {Range(1, 4, 1), Range(2, 2, 1), Range(4, 2, 1), Range(1, 3, 1)})
+
+                         atx.Select(5, 11)
+                         MenuClick(atx, DocFolder(0).FixDelete)
+                         Assert.Equal({"1,0-1,17", "1,5-1,6", "1,4-1,5"}, {Range(1, 4, 1), Range(2, 2, 1), Range(4, 2, 1)})
                      End Sub)
     End Sub
 End Class

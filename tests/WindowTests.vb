@@ -55,6 +55,8 @@ Public Class WindowTests
                          Dim atx = atxDoc(0, 0)
                          DocFolder(0).Activate()
                          atx.Select()
+                         atx.Select(4, 0)
+                         Click(MDICDP.CopyToolStripMenuItem)
                          atx.Select(4, 4)
                          Click(MDICDP.CopyToolStripMenuItem)
                          Assert.Equal("少典之子", Clipboard.GetText())
