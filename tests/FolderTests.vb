@@ -134,8 +134,11 @@ Public Class FolderTests
                              Assert.Equal(4, Boxes.Count)
 
                              PutDoc("夏本紀", .optFdDoc2_2)
-                             Click(MDICDP.FileDocMenuItem2)
-                             Assert.Equal({0, 0}, {dfIndex, dtIndex})
+                             Click(MDICDP.FileDocMenuItem1)
+                             Assert.False(DocFolder(1).IsDisposed)
+                             PutDoc("五帝本紀", .optFdDoc1_1)
+                             Click(MDICDP.FileDocMenuItem1)
+                             Assert.Equal({1, 1}, {dfIndex, dtIndex})
                              PutTree(.tabSubDic_TreeFolder, .optFdTree2_2_Dic, .cmdDicPut)
                              PutTree(.tabSubTree_TreeFolder, .optFdTree1_1, .cmdTreePut)
                              Click(MDICDP.FileKnowledgeMenuItem1)
