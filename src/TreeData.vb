@@ -326,7 +326,7 @@ Module TreeData
         strSql = strSql & "AND [文件標誌.終結檔案] = " & ds.FileID & " "
         strSql = strSql & "AND [文件標誌.起始位置] <= " & SelStart & " "
         strSql = strSql & "AND [文件標誌.終結位置] >= " & SelEnd & " "
-        strSql = strSql & "AND [知識結構.類型] = " & 1 & " "
+        strSql = strSql & "AND [知識結構.類型] = " & 文章結構 & " "
         strSql = strSql & "ORDER BY 文件標誌.樹狀結構ID, 文件標誌.終結位置, 文件標誌.起始位置 DESC"
         rc = dbVALNEVIK.OpenRecordset(strSql)
 
@@ -346,7 +346,7 @@ Module TreeData
                         ' Result Tags have the form kind/treeID/nodeID, for example "1/5/42". Kind
                         ' is 1 here, 2 for term definitions and 3 for contexts, while header and
                         ' placeholder nodes carry -1 instead.
-                        ndNode.Tag = &H1S & "/" & rc.Fields("樹狀結構ID").Value & "/" & rc.Fields("NodeID").Value
+                        ndNode.Tag = 文章結構 & "/" & rc.Fields("樹狀結構ID").Value & "/" & rc.Fields("NodeID").Value
                         ndGeneral.Nodes.Add(ndNode)
 
                         ndTmp = New TreeNode
@@ -368,7 +368,7 @@ Module TreeData
         If slClip.Length <> 0 Then
             strSql = "SELECT 樹狀結構.樹狀結構ID, 樹狀結構.節點ID, 樹狀結構.名稱 "
             strSql = strSql & "FROM (樹狀結構 INNER JOIN 文件標誌 ON (樹狀結構.節點ID = 文件標誌.NodeID) AND (樹狀結構.樹狀結構ID = 文件標誌.樹狀結構ID)) INNER JOIN 知識結構 ON 文件標誌.樹狀結構ID = 知識結構.ID "
-            strSql = strSql & "WHERE(((知識結構.類型) = " & 2 & ")) "
+            strSql = strSql & "WHERE(((知識結構.類型) = " & 字詞釋義 & ")) "
             strSql = strSql & "GROUP BY 樹狀結構.樹狀結構ID, 樹狀結構.節點ID, 樹狀結構.名稱 "
             ' Double quotes in the selection are doubled so the text stays inside the quoted Like
             ' pattern.
@@ -382,7 +382,7 @@ Module TreeData
             pathnode = pathnode & "AND [文件標誌.起始位置] >= " & SelStart & " "
             pathnode = pathnode & "AND [文件標誌.終結位置] <= " & SelEnd & " "
             pathnode = pathnode & "AND [文件標誌.終結位置] > [文件標誌.起始位置] "
-            pathnode = pathnode & "AND [知識結構.類型] = " & 2 & " "
+            pathnode = pathnode & "AND [知識結構.類型] = " & 字詞釋義 & " "
             pathnode = pathnode & "ORDER BY 知識結構.名稱, 文件標誌.樹狀結構ID, 文件標誌.終結位置, 文件標誌.起始位置 DESC"
             ' Unites definitions whose name contains the selected text with type 2 markups lying
             ' inside the selection. The second part drops zero-length markups, and UNION drops
@@ -402,7 +402,7 @@ Module TreeData
                     If pathname.Length > 0 Then
                         ndNode = New TreeNode
                         ndNode.Text = pathname
-                        ndNode.Tag = &H2S & "/" & rc.Fields("樹狀結構ID").Value & "/" & rc.Fields("節點ID").Value
+                        ndNode.Tag = 字詞釋義 & "/" & rc.Fields("樹狀結構ID").Value & "/" & rc.Fields("節點ID").Value
 
                         ndCoref.Nodes.Add(ndNode)
 
@@ -430,7 +430,7 @@ Module TreeData
         ' than enclose it.
         strSql = strSql & "AND [文件標誌.起始位置] >= " & SelStart & " "
         strSql = strSql & "AND [文件標誌.終結位置] <= " & SelEnd & " "
-        strSql = strSql & "AND [知識結構.類型] = " & 4 & " "
+        strSql = strSql & "AND [知識結構.類型] = " & 情境指涉範本 & " "
         strSql = strSql & "AND [樹狀結構.Son] =-1 "     ' Show All Leaf only
         strSql = strSql & "ORDER BY 知識結構.名稱, 文件標誌.樹狀結構ID, 文件標誌.終結位置, 文件標誌.起始位置 DESC"
         rc = dbVALNEVIK.OpenRecordset(strSql)
@@ -458,7 +458,7 @@ Module TreeData
                 If pathname.Length > 0 Then
                     ndNode = New TreeNode
                     ndNode.Text = pathname
-                    ndNode.Tag = &H3S & "/" & rc.Fields("樹狀結構ID").Value & "/" & rc.Fields("節點ID").Value
+                    ndNode.Tag = 情境指涉 & "/" & rc.Fields("樹狀結構ID").Value & "/" & rc.Fields("節點ID").Value
                     ndName.Nodes.Add(ndNode)
 
                     ndTmp = New TreeNode
@@ -513,7 +513,7 @@ Module TreeData
                 Dim Style, Response As Integer
                 Title = "知識結構夾已滿"
                 Msg = "知識結構已滿，請先清除!"
-                Style = 0
+                Style = MB_OK
                 Response = MsgBox(Msg, Style, Title)
                 Exit Sub
             Else
@@ -523,9 +523,9 @@ Module TreeData
 
                 '依複製類別將知識複製到自由Tab
                 Select Case TreeMode
-                    Case 1
+                    Case 文章結構
                         Tree.ID = TreeId
-                        Tree.Style = 1
+                        Tree.Style = 文章結構
                         Tree.Caption = GetTreeName(TreeId)
                         ' Folder and tab are packed into one number, so tf 2 and tt 1 give 9. It
                         ' decodes uniquely only while tt stays below 4.
@@ -533,14 +533,14 @@ Module TreeData
 
                         Call frmCatalog.cmdTreePut_Click(frmCatalog.cmdTreePut, Nothing)
 
-                    Case 2
+                    Case 字詞釋義
                         Dictionary.ID = TreeId
-                        Dictionary.Style = 2
+                        Dictionary.Style = 字詞釋義
                         Dictionary.Caption = GetTreeName(TreeId)
                         TreeFdOpt = tf * 4 + tt
 
                         Call frmCatalog.cmdTreePut_Click(frmCatalog.cmdDicPut, Nothing)
-                    Case 3
+                    Case 情境指涉
                         Context.ID = TreeId
                         Context.Style = 2
                         Context.Caption = GetTreeName(TreeId)
@@ -574,7 +574,7 @@ Module TreeData
         If df = -1 Then
             Call GetFreeDocFolderAndTab(df, dt)
             If df = -1 Then
-                MsgBox("文件夾已滿，請先清除!", 0, "文件夾已滿")
+                MsgBox("文件夾已滿，請先清除!", MB_OK, "文件夾已滿")
                 Exit Sub
             End If
             '放置到指定的Tab中

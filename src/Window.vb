@@ -8,10 +8,7 @@ Module Window
     Public Const SWP_NOMOVE = &H2
     Public Const SWP_NOACTIVATE = &H10
     Public Const SWP_SHOWWINDOW = &H40
-    ''' <summary>
-    ''' Same as SWP_NOSIZE Or SWP_NOMOVE, which is 3.
-    ''' </summary>
-    Public Const SWP_FLAGS = &H1 Or &H2
+    Public Const SWP_FLAGS = SWP_NOSIZE Or SWP_NOMOVE
 
     Declare Sub SetWindowPos Lib "User" (ByVal hWnd%, ByVal hWndInsertAfter%, ByVal X%, _
                  ByVal Y%, ByVal cx%, ByVal cy%, ByVal wFlags%)

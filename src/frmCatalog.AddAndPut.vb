@@ -12,22 +12,22 @@ Partial Public Class frmCatalog
         ' The sender is identified by a substring of its name, tested in this order. Tree gives
         ' type 1, Dic type 2, and Context type 3 or 4 depending on the selected tab.
         If sender.name.ToString.Contains("Tree") Then
-            TreeStyle = 1
+            TreeStyle = 文章結構
             Caption = Trim(txtAddTreeName.Text)
             List = lstTree
 
         ElseIf sender.name.ToString.Contains("Dic") Then
-            TreeStyle = 2
+            TreeStyle = 字詞釋義
             Caption = Trim(txtAddDicName.Text)
             List = lstDictionary
 
 
         ElseIf sender.name.ToString.Contains("Context") Then
             If tabContextList.SelectedTab.Text = "情境指涉名稱" Then
-                TreeStyle = 3
+                TreeStyle = 情境指涉
                 List = lstContext
             Else
-                TreeStyle = 4
+                TreeStyle = 情境指涉範本
                 List = lstContextTemplate
             End If
             Caption = Trim(txtAddContextName.Text)
@@ -43,7 +43,7 @@ Partial Public Class frmCatalog
                 tbTreeList.Fields("類型").Value = TreeStyle
                 ' Only a context reference (type 3) records the template that is selected at that
                 ' moment.
-                If TreeStyle = 3 Then
+                If TreeStyle = 情境指涉 Then
                     tbTreeList.Fields("範本").Value = ContextTemplate.ID
                 End If
                 tbTreeList.Update()

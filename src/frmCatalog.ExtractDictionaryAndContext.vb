@@ -24,9 +24,8 @@ Partial Public Class frmCatalog
 
         response = MsgBox(mesg, style, title)
 
-        ' A return value of 2 is Cancel from the OK/Cancel box. Any other answer goes ahead with
-        ' the extraction.
-        If response = 2 Then
+        ' Any answer but Cancel goes ahead with the extraction.
+        If response = vbCancel Then
             Exit Sub
         End If
 
@@ -94,7 +93,7 @@ Partial Public Class frmCatalog
             ' from here, so this must run before any tab refresh uses it.
             GlobalCode.Dictionary.Caption = lstDictionary.SelectedItem.ToString()
             GlobalCode.Dictionary.ID = lstDictionary.SelectedItem.ItemID
-            GlobalCode.Dictionary.Style = 2
+            GlobalCode.Dictionary.Style = 字詞釋義
             ' These branches match the tab captions. Renaming a tab in the designer silently turns
             ' its branch off.
             Select Case tabSubDictionary.SelectedTab.Text
@@ -295,7 +294,7 @@ Partial Public Class frmCatalog
             ' Selecting a context stores its caption, ID and style for the other handlers.
             ' Templates use style 4 and dictionaries style 2.
             GlobalCode.Context.ID = lstContext.SelectedItem.ItemID
-            GlobalCode.Context.Style = 3
+            GlobalCode.Context.Style = 情境指涉
             ' The sub-tab boxes are shared with the template list. A selection here overwrites
             ' whatever a template selection last put in them.
             Select Case tabSubContext.SelectedTab.Text
@@ -333,7 +332,7 @@ Partial Public Class frmCatalog
             ' The template ID stored here is the one the link-tab refresh reads, including after
             ' tab switches.
             GlobalCode.ContextTemplate.ID = lstContextTemplate.SelectedItem.ItemID
-            GlobalCode.ContextTemplate.Style = 4
+            GlobalCode.ContextTemplate.Style = 情境指涉範本
             Select Case tabSubContext.SelectedTab.Text
                 Case "新增"
                     txtContextName_SubContextAdd.Text = GlobalCode.ContextTemplate.Caption

@@ -69,10 +69,10 @@ Partial Public Class frmCatalog
 
 		' The second argument picks the kind of stored tree to list, matching the target list: 1
 		' trees, 2 dictionaries, 3 contexts, 4 context templates.
-		Database.ListTreeName(lstTree, 1)
-		Database.ListTreeName(lstDictionary, 2)
-		Database.ListTreeName(lstContext, 3)
-		Database.ListTreeName(lstContextTemplate, 4)
+		Database.ListTreeName(lstTree, 文章結構)
+		Database.ListTreeName(lstDictionary, 字詞釋義)
+		Database.ListTreeName(lstContext, 情境指涉)
+		Database.ListTreeName(lstContextTemplate, 情境指涉範本)
 		Database.ListDocName(lstDoc)
 
 		Window.TreeFolder_Activate()

@@ -354,7 +354,7 @@ Partial Public Class frmCatalog
             '更新數據
             Tree.Caption = lstTree.SelectedItem.ToString
             Tree.ID = lstTree.SelectedItem.ItemID
-            Tree.Style = 1
+            Tree.Style = 文章結構
             '再更新整理夾
             Select Case tabSubTree.SelectedTab.Text
                 Case "新增" : txtTreeName_SubTreeAdd.Text = Tree.Caption

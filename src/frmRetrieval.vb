@@ -37,7 +37,7 @@ Public Class frmRetrieval
         Me.Left = 0
         Me.Top = 0
         ' For example, a valnevikWidth of 1000 gives a width of 405.
-        Me.Width = valnevikWidth * 0.405
+        Me.Width = valnevikWidth * TREE_PERCENT
         Me.Height = valnevikHeight
         '移到最前面
         Me.BringToFront()
