@@ -100,7 +100,7 @@ Module TextFile
         Dim r As DocState, rt As TreeState
 
         Dim tf0, nf As Integer
-        Dim rtxDoc As RichTextBox, df0, sb, se As Integer, tf1 As Integer
+        Dim rtxDoc As RichTextBox, df0, sb, se As Integer, ss As Integer
         Dim tvwTree As TreeView
 
         If tf < 0 Or tt < 0 Or df < 0 Or dt < 0 Then Return False
@@ -122,7 +122,7 @@ Module TextFile
         End If
 
         df0 = tbMarkup.Fields("起始檔案").Value
-        tf1 = tbMarkup.Fields("起始位置").Value
+        ss = tbMarkup.Fields("起始位置").Value
         sb = tbMarkup.Fields("終結檔案").Value
         se = tbMarkup.Fields("終結位置").Value
 
@@ -130,12 +130,12 @@ Module TextFile
         ' start file ID is greater than the end file ID, nothing is shown, yet the function still
         ' returns True because a record exists.
         If df0 = r.FileID And sb = r.FileID Then
-            HighlightATX(rtxDoc, tf1, se)
+            HighlightATX(rtxDoc, ss, se)
         ElseIf df0 <= sb Then
             dState(df, dt).FileID = df0
             dState(df, dt).FileName = GetTextFileName(r.ID, df0)
             LoadFile(df, dt)
-            HighlightATX(rtxDoc, tf1, se)
+            HighlightATX(rtxDoc, ss, se)
         End If
         Return True
     End Function
@@ -155,7 +155,7 @@ Module TextFile
         Dim r As DocState, rt As TreeState
         Dim rtxDoc As RichTextBox, df0, sb, se As Integer, nh As Integer
         Dim tvwTree As TreeView
-        Dim SQLString, nname As String, tbMarku As Recordset
+        Dim SQLString, nname As String, rsMarkup As Recordset
 
         If tf < 0 Or tt < 0 Or df < 0 Or dt < 0 Then Exit Sub
 
@@ -183,20 +183,20 @@ Module TextFile
         ' are doubled for the SQL literal, so a"b becomes "a""b".
         SQLString = SQLString + "FROM 知識結構 INNER JOIN (樹狀結構 INNER JOIN 文件標誌 ON (樹狀結構.節點ID = 文件標誌.NodeID) AND (樹狀結構.樹狀結構ID = 文件標誌.樹狀結構ID)) ON 知識結構.ID = 樹狀結構.樹狀結構ID " + _
                       "WHERE 知識結構.範本=" & rt.ID & " AND 樹狀結構.名稱=""" & Replace(nname, """", """""") & """ AND 文件ID=" & r.ID & " AND 起始檔案=" & r.FileID & " AND 起始位置>" & nh & " AND 終結檔案=" & r.FileID & " AND 終結位置<" & se
-        tbMarku = dbVALNEVIK.OpenRecordset(SQLString)
-        If tbMarku.RecordCount = 0 Then tbMarku.Close() : Exit Sub
+        rsMarkup = dbVALNEVIK.OpenRecordset(SQLString)
+        If rsMarkup.RecordCount = 0 Then rsMarkup.Close() : Exit Sub
 
-        tbMarku.MoveFirst()
-        Do While Not tbMarku.EOF
-            rtxDoc.SelectionStart = tbMarku.Fields("起始位置").Value
-            rtxDoc.SelectionLength = tbMarku.Fields("終結位置").Value - rtxDoc.SelectionStart
+        rsMarkup.MoveFirst()
+        Do While Not rsMarkup.EOF
+            rtxDoc.SelectionStart = rsMarkup.Fields("起始位置").Value
+            rtxDoc.SelectionLength = rsMarkup.Fields("終結位置").Value - rtxDoc.SelectionStart
             rtxDoc.SelectionBackColor = MDICDP.txtMarkupColor.BackColor
 
-            tbMarku.MoveNext()
+            rsMarkup.MoveNext()
         Loop
         ' Collapsing the selection keeps the last painted range from showing as a selection.
         rtxDoc.SelectionLength = 0
-        tbMarku.Close()
+        rsMarkup.Close()
     End Sub
 
     Public Sub DeleteDocMarkup(ByVal DocId As Integer)

@@ -4,7 +4,7 @@ Module TreeData
 
     Public Sub LoadTree(ByVal tf As Integer, ByVal tt As Integer)
         Dim ndNew As New TreeNode
-        Dim wlt As Integer
+        Dim ChildID As Integer
 
         With Window.tlstTree(tf, tt)
             .Tag = GlobalCode.tState(tf, tt).ID
@@ -18,14 +18,14 @@ Module TreeData
             tbTree.Seek("=", GlobalCode.tState(tf, tt).ID, -1)
             ndNew.Text = tbTree.Fields("名稱").Value
             ndNew.Tag = tbTree.Fields("節點ID").Value
-            wlt = tbTree.Fields("Son").Value
+            ChildID = tbTree.Fields("Son").Value
 
             '在Tree上加第一個節點
             .Nodes.Add(ndNew)
 
             ' A root with children gets a Loading... placeholder with Tag -1, so the tree shows it
             ' as expandable before its real children are read.
-            If wlt > 0 Then       '第一個節點為次層
+            If ChildID > 0 Then       '第一個節點為次層
                 ndNew = New TreeNode
                 ndNew.Text = "Loading..."
                 ndNew.Tag = -1

@@ -323,15 +323,15 @@ Module Window
 
     '離開cdp
     Public Sub MDIForm_QueryUnload()
-        Dim style As Integer, Msg As Integer, title As String
+        Dim style As Integer, response As Integer, title As String
 
         ' The question is asked only while a tree or document window is still shown. MDI_CLOSE is
         ' 0 to stay and -1 to quit.
         If (Not NoTreeVisible() Or Not NoDocVisible()) Then
             style = MsgBoxStyle.OkCancel + MsgBoxStyle.Question
-            Msg = MsgBox("知識結構夾或文件夾尚末關閉，" & "您確定要離開本系統嗎？", style, title)
+            response = MsgBox("知識結構夾或文件夾尚末關閉，" & "您確定要離開本系統嗎？", style, title)
 
-            If Msg = vbCancel Then
+            If response = vbCancel Then
                 MDI_CLOSE = 0
             Else
                 MDI_CLOSE = -1

@@ -467,10 +467,10 @@ Partial Public Class frmCatalog
 
     Private Sub optFdDoc1_1_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles optFdDoc1_1.CheckedChanged, optFdDoc1_2.CheckedChanged, optFdDoc1_3.CheckedChanged, optFdDoc1_4.CheckedChanged, optFdDoc2_1.CheckedChanged, optFdDoc2_2.CheckedChanged, optFdDoc2_3.CheckedChanged, optFdDoc2_4.CheckedChanged
 
-        Dim optTree As RadioButton
+        Dim optDoc As RadioButton
 
-        optTree = sender
-        If optTree.Checked Then
+        optDoc = sender
+        If optDoc.Checked Then
 
             ' In "optFdDoc2_4", character 9 is the folder digit and everything from character 11
             ' on is the tab digit. That gives cdfIndex 1, cdtIndex 3 and DocFdOpt 7.

@@ -533,7 +533,7 @@ Partial Public Class frmCatalog
     End Sub
 
     Private Sub cmdDeleteDocLink_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDeleteDocLink.Click, cmdDeleteDocLink_Dic.Click, cmdDeleteDocLink_Context.Click
-        Dim keep As Integer
+        Dim docid As Integer
         Dim n, k As Integer
         Dim docname As String
         Dim lst As ListBox
@@ -557,8 +557,7 @@ Partial Public Class frmCatalog
                 id = Context.ID
         End Select
         docname = lst.SelectedItem.itemtext
-        ' Here keep holds the linked document's id, not a list index.
-        keep = lst.SelectedItem.itemid
+        docid = lst.SelectedItem.itemid
 
         title = "確定刪除連結"
         msg = "您確定要刪除文件【" & docname & "】的連結嗎？刪除文件連結會刪除相關的文件標誌。"
@@ -571,7 +570,7 @@ Partial Public Class frmCatalog
             For k = 0 To 3
                 ' The link is protected while the document is open in any pane, whichever of its
                 ' files that pane shows.
-                If dState(n, k).Visible And dState(n, k).ID = keep Then
+                If dState(n, k).Visible And dState(n, k).ID = docid Then
                     title = "無法刪除連結"
                     msg = "文件【" & docname & "】正在使用中，"
                     msg = msg & "請從文件夾中取出後，再予刪除。"
@@ -582,7 +581,7 @@ Partial Public Class frmCatalog
             Next k
         Next n
         '先刪除文件的標誌
-        DeleteTreeDocMarkup(id, keep)
+        DeleteTreeDocMarkup(id, docid)
         '再刪除連結
         n = lst.SelectedIndex
         lst.Items.RemoveAt(n)

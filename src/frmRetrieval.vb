@@ -73,10 +73,10 @@ Public Class frmRetrieval
     Private Sub TreeView1_BeforeExpand(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewCancelEventArgs) Handles TreeView1.BeforeExpand, TreeView2.BeforeExpand, TreeView3.BeforeExpand, TreeView4.BeforeExpand
         Dim rsTree_Doc As DAO.Recordset
         Dim SQL As String
-        Dim FileID As Integer
-        Dim FlowerID As Integer
+        Dim DocID As Integer
+        Dim TreeID As Integer
         Dim NodeID As Integer
-        Dim ParentID As Integer
+        Dim TreeMode As Integer
         Dim BeginFile As Integer
         Dim BeginPos As Integer
         Dim EndFile As Integer
@@ -91,13 +91,13 @@ Public Class frmRetrieval
             If strTag = "-1" Then
                 Exit Sub
             End If
-            ' A structure node's tag is "ParentID/FlowerID/NodeID".
+            ' A structure node's tag is "TreeMode/TreeID/NodeID".
             item = strTag.Split("/")
-            ParentID = item(0)
-            FlowerID = item(1)
+            TreeMode = item(0)
+            TreeID = item(1)
             NodeID = item(2)
             SQL = "SELECT * FROM [文件標誌] "
-            SQL = SQL & "WHERE [文件標誌.樹狀結構ID] = " & FlowerID & " "
+            SQL = SQL & "WHERE [文件標誌.樹狀結構ID] = " & TreeID & " "
             SQL = SQL & "AND [文件標誌.NodeID] = " & NodeID & " "
 
             rsTree_Doc = dbVALNEVIK.OpenRecordset(SQL)
@@ -105,7 +105,7 @@ Public Class frmRetrieval
             ' skipped here.
             If rsTree_Doc.RecordCount <> 0 Then
                 Do
-                    FileID = rsTree_Doc.Fields("文件ID").Value
+                    DocID = rsTree_Doc.Fields("文件ID").Value
                     BeginFile = rsTree_Doc.Fields("起始檔案").Value
                     BeginPos = rsTree_Doc.Fields("起始位置").Value
                     EndFile = rsTree_Doc.Fields("終結檔案").Value
@@ -113,10 +113,10 @@ Public Class frmRetrieval
 
 
                     FirstNode = New TreeNode
-                    FirstNode.Text = GetDocName(FileID)
+                    FirstNode.Text = GetDocName(DocID)
                     ' A leading 0 marks a document node, e.g. "0/12/1/40/2/15". LookupDoc_Click
                     ' and ContextMenuTree_Opening depend on this layout.
-                    FirstNode.Tag = CStr(0) + "/" + CStr(FileID) + "/" + CStr(BeginFile) + "/" + CStr(BeginPos) + "/" + CStr(EndFile) + "/" + CStr(EndPos)
+                    FirstNode.Tag = CStr(0) + "/" + CStr(DocID) + "/" + CStr(BeginFile) + "/" + CStr(BeginPos) + "/" + CStr(EndFile) + "/" + CStr(EndPos)
                     e.Node.Nodes.Add(FirstNode)
                     rsTree_Doc.MoveNext()
                 Loop Until rsTree_Doc.EOF
@@ -156,9 +156,9 @@ Public Class frmRetrieval
         Dim strTag As String
         Dim item As String()
         Dim NodeID As Integer
-        Dim FlowerID As Integer
-        Dim ParentID As Integer
-        Dim FileID As Integer
+        Dim TreeID As Integer
+        Dim TreeMode As Integer
+        Dim DocID As Integer
         Dim BeginFile As Integer
         Dim BeginPos As Integer
         Dim EndFile As Integer
@@ -168,19 +168,19 @@ Public Class frmRetrieval
         strTag = tlstTree.SelectedNode.Tag
         If strTag = "-1" Then Exit Sub
         item = strTag.Split("/")
-        ParentID = item(0)
+        TreeMode = item(0)
         ' A nonzero first field means a structure node; 0 means a document node.
-        If ParentID <> 0 Then
-            FlowerID = item(1)
+        If TreeMode <> 0 Then
+            TreeID = item(1)
             NodeID = item(2)
-            RetrievalTree(ParentID, FlowerID, NodeID)
+            RetrievalTree(TreeMode, TreeID, NodeID)
         Else
-            FileID = item(1)
+            DocID = item(1)
             BeginFile = item(2)
             BeginPos = item(3)
             EndFile = item(4)
             EndPos = item(5)
-            RetrievalDoc2(FileID, BeginFile, BeginPos, EndFile, EndPos)
+            RetrievalDoc2(DocID, BeginFile, BeginPos, EndFile, EndPos)
         End If
     End Sub
     Private Sub ContextMenuTree_Opening(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles ContextMenuTree.Opening

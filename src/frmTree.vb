@@ -161,16 +161,16 @@ Public Class frmTree
         Dim ndNew As TreeNode
         Dim ndTmp As TreeNode
         Dim TreeId As Integer = sender.Tag
-        Dim wlt As Integer
+        Dim ChildID As Integer
 
         If e.Node.Nodes.Count = 0 OrElse CInt(e.Node.FirstNode.Tag) <> -1 Then Exit Sub
         e.Node.Nodes.Clear()
 
         tbTree.Index = "Node"
         tbTree.Seek("=", TreeId, e.Node.Tag)
-        wlt = tbTree.Fields("Son").Value
-        Do While wlt <> -1
-            tbTree.Seek("=", TreeId, wlt)
+        ChildID = tbTree.Fields("Son").Value
+        Do While ChildID <> -1
+            tbTree.Seek("=", TreeId, ChildID)
             If tbTree.NoMatch Then Exit Do
             ndNew = New TreeNode
             ndNew.Text = tbTree.Fields("名稱").Value
@@ -182,7 +182,7 @@ Public Class frmTree
                 ndNew.Nodes.Add(ndTmp)
             End If
             e.Node.Nodes.Add(ndNew)
-            wlt = tbTree.Fields("Brother").Value
+            ChildID = tbTree.Fields("Brother").Value
         Loop
     End Sub
 
