@@ -68,14 +68,10 @@ Module Database
 
     End Sub
     Public Function GetTextFileName(ByVal DocID As Integer, ByVal FileID As Integer) As String
-        Dim DoCName As String
-
         ' Seek uses tbDocFile's current index, whose key must be document ID then file ID, in that
         ' order.
         tbDocFile.Seek("=", DocID, FileID)
-        DoCName = tbDocFile("名稱").Value
-
-        GetTextFileName = DoCName
+        GetTextFileName = tbDocFile("名稱").Value
 
     End Function
     Public Function GetTemplateName(ByVal ContextId As Integer) As String
@@ -292,25 +288,15 @@ Module Database
 
     End Function
     Public Function GetDocName(ByVal DocID As Integer) As String
-        Dim DoCName As String
-
-
         tbDocList.Seek("=", DocID)
-        DoCName = tbDocList("名稱").Value
-
-        GetDocName = DoCName
+        GetDocName = tbDocList("名稱").Value
 
     End Function
 
     Public Function GetTreeName(ByVal TreeID As Integer) As String
-        Dim TreeName As String
-
-
         ' This moves tbTreeList, the recordset ListTreeName walks.
         tbTreeList.Seek("=", TreeID)
-        TreeName = tbTreeList("名稱").Value
-
-        GetTreeName = TreeName
+        GetTreeName = tbTreeList("名稱").Value
 
     End Function
 

@@ -33,11 +33,9 @@ Module TextFile
 
     Public Sub LoadFile(ByVal df As Integer, ByVal dt As Integer)
         Dim r As DocState
-        Dim d As String
         Dim rtxDoc As RichTextBox
 
         r = dState(df, dt)
-        d = r.FileName
         rtxDoc = atxDoc(df, dt)
 
         rtxDoc.Cursor = Cursors.WaitCursor
@@ -49,14 +47,14 @@ Module TextFile
             rtxDoc.SelectionHangingIndent = 0
         End If
 
-        rtxDoc.LoadFile(ValnevikDocuments & "\" & d, RichTextBoxStreamType.PlainText)
+        rtxDoc.LoadFile(ValnevikDocuments & "\" & r.FileName, RichTextBoxStreamType.PlainText)
         ' The tag holds the document ID, not the file ID.
         rtxDoc.Tag = r.ID
         rtxDoc.Cursor = Cursors.Default
     End Sub
 
     Public Sub MarkupTree(ByVal tf As Integer, ByVal tt As Integer, ByVal df As Integer, ByVal dt As Integer)
-        Dim sb, ss, se, sn As Integer, df0, tf0, nf As Integer
+        Dim sb, ss, se As Integer, df0, tf0, nf As Integer
         Dim r As DocState
         Dim rtxDoc As RichTextBox
         Dim tvwTree As TreeView
@@ -78,8 +76,7 @@ Module TextFile
         ' The seek key is (tree, node, document), so each node keeps one range per document.
         ' Marking again overwrites the earlier range instead of adding a second one.
         tbMarkup.Seek("=", tf0, nf, r.ID)
-        sn = tbMarkup.NoMatch
-        If sn Then
+        If tbMarkup.NoMatch Then
             tbMarkup.AddNew()
             tbMarkup.Fields("樹狀結構ID").Value = tf0
             tbMarkup.Fields("NodeID").Value = nf
@@ -153,7 +150,7 @@ Module TextFile
 
     Public Sub HighLightTextFileContext(ByVal tf As Integer, ByVal tt As Integer, ByVal df As Integer, ByVal dt As Integer)
         Dim r As DocState, rt As TreeState
-        Dim rtxDoc As RichTextBox, df0, sb, se As Integer, nh As Integer
+        Dim rtxDoc As RichTextBox, se As Integer, nh As Integer
         Dim tvwTree As TreeView
         Dim SQLString, nname As String, rsMarkup As Recordset
 
@@ -166,8 +163,6 @@ Module TextFile
         tvwTree = tlstTree(tf, tt)
         If tvwTree.SelectedNode Is Nothing Then Exit Sub
         nname = tvwTree.SelectedNode.Text
-        df0 = r.FileID
-        sb = r.FileID
         ' With no selection the search covers the whole file, from -1 to Integer.MaxValue. Both
         ' bounds are strict, so only ranges lying strictly inside are painted.
         If rtxDoc.SelectionLength > 0 Then

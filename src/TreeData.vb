@@ -59,8 +59,7 @@ Module TreeData
         Dim rc As Recordset
         Dim twd As TreeView
 
-        Dim kd As TreeState = tState(tf, tt)
-        Dim kid As Integer = kd.ID
+        Dim kid As Integer = tState(tf, tt).ID
         twd = tlstTree(tf, tt)
         ds = dState(df, dt)
         atx = atxDoc(df, dt)
@@ -510,11 +509,11 @@ Module TreeData
                 'message for no more room
                 Dim Msg As String
                 Dim Title As String
-                Dim Style, Response As Integer
+                Dim Style As Integer
                 Title = "知識結構夾已滿"
                 Msg = "知識結構已滿，請先清除!"
                 Style = MB_OK
-                Response = MsgBox(Msg, Style, Title)
+                MsgBox(Msg, Style, Title)
                 Exit Sub
             Else
                 '放置到指定的Tab中

@@ -261,10 +261,7 @@ Module Window
     ''' Tab labels are numbered from 1, so dIndex 2 gives "3.".
     ''' </summary>
     Public Function TabCaption(ByVal dIndex As Integer) As String
-        Dim ret As String
-
-        ret = (dIndex + 1) & "."
-        TabCaption = ret
+        TabCaption = (dIndex + 1) & "."
     End Function
 
     '當選取一個知識結構視窗

@@ -116,7 +116,7 @@ Public Class frmRetrieval
                     FirstNode.Text = GetDocName(DocID)
                     ' A leading 0 marks a document node, e.g. "0/12/1/40/2/15". LookupDoc_Click
                     ' and ContextMenuTree_Opening depend on this layout.
-                    FirstNode.Tag = CStr(0) + "/" + CStr(DocID) + "/" + CStr(BeginFile) + "/" + CStr(BeginPos) + "/" + CStr(EndFile) + "/" + CStr(EndPos)
+                    FirstNode.Tag = "0/" & DocID & "/" & BeginFile & "/" & BeginPos & "/" & EndFile & "/" & EndPos
                     e.Node.Nodes.Add(FirstNode)
                     rsTree_Doc.MoveNext()
                 Loop Until rsTree_Doc.EOF
